@@ -1,0 +1,4 @@
+Partial Class ASR
+    Inherits System.Windows.Forms.Form
+
+End Class
