@@ -1,0 +1,54 @@
+-- The database the program keeps everything in. The OleDb stand-in (stubs/OleDb.vb) makes
+-- PathoLab.mdb from this file at its first open. Columns read by position through "Select *"
+-- stand in the order the code reads them.
+CREATE TABLE Patient (PatientName TEXT NOT NULL UNIQUE, Gender TEXT, Address TEXT, ContactNo TEXT, BloodGroup TEXT, LabNo INTEGER);
+CREATE TABLE Doctor (DocName TEXT NOT NULL UNIQUE);
+CREATE TABLE Lab (LabTitle TEXT);
+CREATE TABLE PrintPreference (PrintPref TEXT);
+CREATE TABLE Analyser (Haematology TEXT, Chemistry TEXT);
+CREATE TABLE Shortcuts (Shortcut TEXT, Meaning TEXT);
+CREATE TABLE Login (ID TEXT, Pwd TEXT);
+CREATE TABLE TestMaster (TestName TEXT, TestNo TEXT, TableName TEXT, TestRate DOUBLE);
+CREATE TABLE TestHistory (TestName TEXT, TestId INTEGER, TestDate DATETIME, PatientName TEXT, DocName TEXT, LabNo INTEGER);
+CREATE TABLE TestBillHistory (TestName TEXT, TestId INTEGER, TestDate DATETIME, PatientName TEXT, DocName TEXT, TestRate DOUBLE);
+CREATE TABLE OtherTests (TestId INTEGER, TestName TEXT, TestDate DATETIME, Result TEXT, PatientName TEXT, DocName TEXT);
+CREATE TABLE Biochemical (TestId INTEGER, TestDate DATETIME, GluFast TEXT, GluPGPL TEXT, BUrea TEXT, SCreatinine TEXT, BUN TEXT, SCholesterol TEXT, SGOT TEXT, CKMB TEXT, HDL TEXT, STri TEXT, SGPT TEXT, Total TEXT, Direct TEXT, Indirect TEXT, AlkPhosphtase TEXT, SerumProtein TEXT, Albumin TEXT, Globulin TEXT, AGRatio TEXT, LDH TEXT, Amylase TEXT, UricAcid TEXT, Phosphorous TEXT, Calcium TEXT, GT TEXT, PatientName TEXT, DocName TEXT);
+CREATE TABLE CustomizedTest (TestId INTEGER, TestName TEXT, TestDate DATETIME, TestTitle TEXT, Result1 TEXT, Result2 TEXT, PatientName TEXT, DocName TEXT);
+CREATE TABLE DefinedTestMaster (SrNo INTEGER PRIMARY KEY AUTOINCREMENT, TestName TEXT, TableName TEXT, TestRate DOUBLE, Note TEXT);
+CREATE TABLE DefineTest (SrNo INTEGER PRIMARY KEY AUTOINCREMENT, TestName TEXT, Parameter TEXT, Range TEXT);
+CREATE TABLE DefineTestParameterValue (SrNo INTEGER PRIMARY KEY AUTOINCREMENT, TestName TEXT, TestId INTEGER, TestDate DATETIME, Parameter TEXT, Result TEXT, Range TEXT, PatientName TEXT, DocName TEXT);
+
+INSERT INTO Lab (LabTitle) VALUES ('Pathology Laboratory');
+INSERT INTO PrintPreference (PrintPref) VALUES ('Letter Head');
+INSERT INTO Analyser (Haematology, Chemistry) VALUES ('', '');
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Examination of Blood & Urine', 'test1', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Examination of Blood', 'test2', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Examination of Urine', 'test3', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Examination of Cerebrospinal Fluid (C. S. F.)', 'test4', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Examination of Semen', 'test5', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Serum Lipid Profile', 'test6', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Glucose Test (EAM)', 'test7', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Examination of Faeces', 'test8', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Prothrombin Time', 'test9', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('S. Electrolyte (Determination of Na+/K+/Cl in Serum)', 'test10', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Maleria Antigen', 'test11', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Australia Antigen', 'test12', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('R. A. Test (Rheumatoid Factor - Latex agglutination test)', 'test13', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Venereal Disease Test (V. D. Test)', 'test14', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Examination of Urine for H. C. G. (Pregnancy)', 'test15', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('HIV - 1 & HIV - 2 Test', 'test16', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Tuberculin Skin Test (Mantoux Test)', 'test17', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Anti Streptolysin ''O'' Titre (ASO Latex Agglutination Test)', 'test18', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Glycosylated Haemoglobin (HbA1c)', 'test19', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Examination of Fluid', 'test20', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Biochemical Test', 'test21', 'Biochemical', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Complete Blood Count', 'test22', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Haemoglobin Test', 'test23', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Sickle Cells Test', 'test24', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Erythrocytes Sedimentation Rate (E. S. R.)', 'test25', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Blood Group', 'test26', 'Patient', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Dengue Test', 'test27', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('24 Hours Urine Protein', 'test28', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Thyroid Function Test', 'test29', 'OtherTests', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Antibiotic Sensitivity Test', 'test30', 'ASR', 0);
+INSERT INTO TestMaster (TestName, TestNo, TableName, TestRate) VALUES ('Customized Test', 'test31', 'CustomizedTest', 0);

@@ -1,0 +1,82 @@
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs a test as a user meets the program: on a UI thread of its own, in a folder of its own where
+''' the database is made anew, with a timer that answers the message boxes and drives the forms
+''' that open modally. A test that hangs fails after a minute.
+''' </summary>
+Public Module Ui
+    ''' <summary>The text of each message box shown, in order.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly answers As New Queue(Of String)
+    Private ReadOnly steps As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
+
+    Public Sub Run(ByVal body As Action)
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "patholab-" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PathoLab.sql"), IO.Path.Combine(folder, "PathoLab.sql"))
+        Environment.CurrentDirectory = folder
+        Messages.Clear()
+        answers.Clear()
+        steps.Clear()
+        Dim failure As Exception = Nothing
+        Dim thread As New Thread(Sub()
+                                     Dim timer As New Windows.Forms.Timer With {.Interval = 50}
+                                     AddHandler timer.Tick, AddressOf Tick
+                                     timer.Start()
+                                     Try
+                                         body()
+                                     Catch ex As Exception
+                                         failure = ex
+                                     End Try
+                                     timer.Dispose()
+                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                         f.Dispose()
+                                     Next
+                                 End Sub)
+        thread.SetApartmentState(ApartmentState.STA)
+        thread.Start()
+        If Not thread.Join(60000) Then Throw New TimeoutException("The test hung; messages: " & String.Join(" / ", Messages))
+        Environment.CurrentDirectory = IO.Path.GetTempPath()
+        IO.Directory.Delete(folder, True)
+        If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ''' <summary>Queues the buttons to press on the next message boxes; any other box gets its last button.</summary>
+    Public Sub Answer(ByVal ParamArray buttons() As String)
+        For Each b As String In buttons
+            answers.Enqueue(b)
+        Next
+    End Sub
+
+    ''' <summary>Queues what to do in the next form of type T once it is shown.</summary>
+    Public Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
+        steps.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) act(CType(f, T))))
+    End Sub
+
+    Public Function Printouts() As String()
+        If Not IO.Directory.Exists("printouts") Then Return New String() {}
+        Return IO.Directory.GetFiles("printouts").OrderBy(Function(f) IO.File.GetCreationTimeUtc(f)).ThenBy(Function(f) f).Select(Function(f) IO.File.ReadAllText(f)).ToArray()
+    End Function
+
+    Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Visible OrElse f.Tag Is "done" Then Continue For
+            If f.GetType.Name = "MessageBoxForm" Then
+                f.Tag = "done"
+                Messages.Add(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                Dim buttons = f.Controls.OfType(Of Button)().ToList()
+                Dim wanted As String = If(answers.Count > 0, answers.Dequeue(), Nothing)
+                Dim pick As Button = If(buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = wanted), buttons.Last())
+                f.BeginInvoke(New Action(AddressOf pick.PerformClick))
+            ElseIf steps.Count > 0 AndAlso steps.Peek.Key Is f.GetType Then
+                f.Tag = "done"
+                Dim act As Action(Of Form) = steps.Dequeue().Value
+                f.BeginInvoke(New Action(Sub() act(f)))
+            End If
+        Next
+    End Sub
+End Module
