@@ -19,7 +19,7 @@ Public Class Maleria
         ' form is shown so Load takes this branch and keeps the existing test id instead of taking
         ' a new one.
         If Me.lblaction.Text = "Edit" Then
-            Me.txtrate.Text = util.GetTestRate("Malaria Antigen", Me.lbltestid.Text, Me.lblname.Text)
+            Me.txtrate.Text = util.GetTestRate("Maleria Antigen", Me.lbltestid.Text, Me.lblname.Text)
         Else
             ' The next id is taken once, when the form opens, and is not changed afterwards.
             Me.lbltestid.Text = util.GetNextTestId(util.GetTableName("Maleria Antigen"), "Maleria Antigen").ToString
@@ -146,7 +146,7 @@ Public Class Maleria
             con.Close()
         End Try
 
-        util.SaveTestBillHistory("Malaria Antigen", Me.lbltestid.Text, Me.testdate.Text, Me.lblname.Text, Me.lbldoc.Text, Me.txtrate.Text)
+        util.SaveTestBillHistory("Maleria Antigen", Me.lbltestid.Text, Me.testdate.Text, Me.lblname.Text, Me.lbldoc.Text, Me.txtrate.Text)
     End Sub
 
     Sub UpdateTestHistory()
@@ -172,7 +172,7 @@ Public Class Maleria
             con.Close()
         End Try
 
-        util.UpdateTestBillHistory("Malaria Antigen", Me.lbltestid.Text, Me.testdate.Text, Me.lblname.Text, Me.lbldoc.Text, Me.txtrate.Text)
+        util.UpdateTestBillHistory("Maleria Antigen", Me.lbltestid.Text, Me.testdate.Text, Me.lblname.Text, Me.lbldoc.Text, Me.txtrate.Text)
     End Sub
 
     Public Sub OpenForEdit(ByVal testid As String, ByVal patientname As String)
@@ -341,7 +341,7 @@ Public Class Maleria
 
         ' The receipt prompt comes first, so the receipt prints before the report.
         If MessageBox.Show("Do you want print receipt?", "Patho Lab", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-            util.PrintReceipt(patient, CStr(testid), "Malaria Antigen", Nothing)
+            util.PrintReceipt(patient, CStr(testid), "Maleria Antigen", Nothing)
         End If
 
         ' With the "Blank" preference the header subreport is filled from the Lab table. This must
