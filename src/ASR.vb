@@ -155,7 +155,7 @@ Partial Public Class ASR
             dr = cmd.ExecuteReader
             While dr.Read
                 lbltestid.Text = dr.Item(0).ToString
-                testdate.Text = dr.Item(1).ToString
+                testdate.Value = dr.Item(1)
                 txtculture.Text = dr.Item(2).ToString
                 txtorg.Text = dr.Item(3).ToString
                 txtremark.Text = dr.Item(4).ToString

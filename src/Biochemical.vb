@@ -289,7 +289,7 @@ Public Class Biochemical
             If dr.HasRows Then
                 While dr.Read
                     lbltestid.Text = dr.Item(0).ToString
-                    testdate.Text = dr.Item(1).ToString
+                    testdate.Value = dr.Item(1)
                     txtglufast.Text = dr.Item(2).ToString
                     txtglupgpl.Text = dr.Item(3).ToString
                     txturea.Text = dr.Item(4).ToString

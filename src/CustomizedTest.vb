@@ -204,7 +204,7 @@ Public Class CustomizedTest
                     ' These ordinals depend on the CustomizedTest column order used in SaveReport:
                     ' TestId, TestName, TestDate, TestTitle, Result1, Result2, PatientName,
                     ' DocName.
-                    testdate.Text = dr(2).ToString
+                    testdate.Value = dr(2)
                     txttitle.Text = dr(3).ToString
                     txtresult.Text = dr(4).ToString & dr(5).ToString
                     lblname.Text = dr(6).ToString

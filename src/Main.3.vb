@@ -403,9 +403,9 @@ Partial Public Class Main
                 ' Only the exact values "Male" and "Female" change the radio buttons. Any other
                 ' stored value leaves the previous choice in place.
                 If reader.Item(1).ToString = "Male" Then
-                    rbmale.Select()
+                    rbmale.Checked = True
                 ElseIf reader.Item(1).ToString = "Female" Then
-                    rbfemale.Select()
+                    rbfemale.Checked = True
                 End If
                 txtaddress.Text = reader.Item(2).ToString
                 txtcontact.Text = reader.Item(3).ToString

@@ -206,7 +206,7 @@ Public Class Maleria
                     ' Columns are read by position, so this relies on OtherTests keeping the order
                     ' TestId, TestName, TestDate, Result, PatientName, DocName used by the insert.
                     Me.lbltestid.Text = dr.Item(0).ToString
-                    Me.testdate.Text = dr.Item(2).ToString
+                    Me.testdate.Value = dr.Item(2)
                     Me.txtresult.Text = dr.Item(3).ToString
                     Me.lblname.Text = dr.Item(4).ToString
                     Me.lbldoc.Text = dr.Item(5).ToString

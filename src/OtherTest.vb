@@ -403,7 +403,7 @@ exitloop:
                     testDetails(0, i).Value = dr(0).ToString
                     ' Date and doctor are the same on every row of a report, and the values from
                     ' the last row read are kept.
-                    testdate.Text = dr(3).ToString
+                    testdate.Value = dr(3)
                     testDetails(1, i).Value = dr(4).ToString
                     testDetails(2, i).Value = dr(5).ToString
                     testDetails(3, i).Value = dr(6).ToString

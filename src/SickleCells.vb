@@ -224,7 +224,7 @@ Public Class SickleCells
                     ' TestName, TestDate, Result, PatientName, DocName. If several rows match, the
                     ' last one wins.
                     lbltestid.Text = dr(0).ToString
-                    testdate.Text = dr(2).ToString
+                    testdate.Value = dr(2)
                     txtresult.Text = dr(3).ToString
                     lblname.Text = dr(4).ToString
                     lbldoc.Text = dr(5).ToString

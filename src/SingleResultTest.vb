@@ -147,7 +147,7 @@ Partial Public MustInherit Class SingleResultTest
             dr = cmd.ExecuteReader
             While dr.Read
                 Me.lbltestid.Text = dr.Item(0).ToString
-                Me.testdate.Text = dr.Item(2).ToString
+                Me.testdate.Value = dr.Item(2)
                 Me.txtresult.Text = dr.Item(3).ToString
                 Me.lblname.Text = dr.Item(4).ToString
                 Me.lbldoc.Text = dr.Item(5).ToString

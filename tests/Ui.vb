@@ -13,6 +13,7 @@ Public Module Ui
     Public ReadOnly Messages As New List(Of String)
     Private ReadOnly answers As New Queue(Of String)
     Private ReadOnly steps As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private ReadOnly failures As New List(Of Exception)
 
     Public Sub Run(ByVal body As Action)
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "patholab-" & Guid.NewGuid.ToString("N"))
@@ -22,6 +23,7 @@ Public Module Ui
         Messages.Clear()
         answers.Clear()
         steps.Clear()
+        failures.Clear()
         Dim failure As Exception = Nothing
         Dim thread As New Thread(Sub()
                                      Dim timer As New Windows.Forms.Timer With {.Interval = 50}
@@ -41,8 +43,10 @@ Public Module Ui
         thread.Start()
         If Not thread.Join(60000) Then Throw New TimeoutException("The test hung; messages: " & String.Join(" / ", Messages))
         Environment.CurrentDirectory = IO.Path.GetTempPath()
-        IO.Directory.Delete(folder, True)
+        If Environment.GetEnvironmentVariable("KEEP") Is Nothing Then IO.Directory.Delete(folder, True)
+        If failure Is Nothing AndAlso failures.Count > 0 Then failure = failures(0)
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
+        Assert.True(steps.Count = 0, "A form the test waited for was not shown")
     End Sub
 
     ''' <summary>Queues the buttons to press on the next message boxes; any other box gets its last button.</summary>
@@ -55,6 +59,15 @@ Public Module Ui
     ''' <summary>Queues what to do in the next form of type T once it is shown.</summary>
     Public Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
         steps.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) act(CType(f, T))))
+    End Sub
+
+    ''' <summary>Clicks a control as the user does, a label included.</summary>
+    Public Sub Click(ByVal ctrl As Control)
+        ctrl.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctrl, {EventArgs.Empty})
+    End Sub
+
+    Public Sub Press(ByVal ctrl As Control, ByVal key As Keys)
+        ctrl.GetType.GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctrl, {New KeyEventArgs(key)})
     End Sub
 
     Public Function Printouts() As String()
@@ -75,7 +88,14 @@ Public Module Ui
             ElseIf steps.Count > 0 AndAlso steps.Peek.Key Is f.GetType Then
                 f.Tag = "done"
                 Dim act As Action(Of Form) = steps.Dequeue().Value
-                f.BeginInvoke(New Action(Sub() act(f)))
+                f.BeginInvoke(New Action(Sub()
+                                             Try
+                                                 act(f)
+                                             Catch ex As Exception
+                                                 failures.Add(ex)
+                                                 f.Close()
+                                             End Try
+                                         End Sub))
             End If
         Next
     End Sub
