@@ -77,7 +77,8 @@ Public Class Security
                 rsa.FromXmlString(PublicKey)
                 Return rsa.VerifyData(Text.Encoding.UTF8.GetBytes(Environment.MachineName.ToUpperInvariant), "SHA256", Convert.FromBase64String(key.Trim))
             End Using
-        Catch ex As FormatException
+        Catch ex As Exception
+            ' Text that is no signature at all, or not one of the right length.
             Return False
         End Try
     End Function

@@ -12,7 +12,7 @@ Public Module Ui
     ''' <summary>The text of each message box shown, in order.</summary>
     Public ReadOnly Messages As New List(Of String)
     Private ReadOnly answers As New Queue(Of String)
-    Private ReadOnly steps As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private ReadOnly steps As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
     Private ReadOnly failures As New List(Of Exception)
 
     Public Sub Run(ByVal body As Action)
@@ -20,6 +20,8 @@ Public Module Ui
         IO.Directory.CreateDirectory(folder)
         IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PathoLab.sql"), IO.Path.Combine(folder, "PathoLab.sql"))
         Environment.CurrentDirectory = folder
+        ' Mono's file dialogs complain, in a message box of their own, when the desktop folder is missing.
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         Messages.Clear()
         answers.Clear()
         steps.Clear()
@@ -58,7 +60,12 @@ Public Module Ui
 
     ''' <summary>Queues what to do in the next form of type T once it is shown.</summary>
     Public Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
-        steps.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) act(CType(f, T))))
+        WhenShown(Function(f) TypeOf f Is T, Sub(f) act(CType(f, T)))
+    End Sub
+
+    ''' <summary>Queues what to do in the next form shown that fits, such as a file dialog.</summary>
+    Public Sub WhenShown(ByVal fits As Func(Of Form, Boolean), ByVal act As Action(Of Form))
+        steps.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(fits, act))
     End Sub
 
     ''' <summary>Clicks a control as the user does, a label included.</summary>
@@ -85,7 +92,7 @@ Public Module Ui
                 Dim wanted As String = If(answers.Count > 0, answers.Dequeue(), Nothing)
                 Dim pick As Button = If(buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = wanted), buttons.Last())
                 f.BeginInvoke(New Action(AddressOf pick.PerformClick))
-            ElseIf steps.Count > 0 AndAlso steps.Peek.Key Is f.GetType Then
+            ElseIf steps.Count > 0 AndAlso steps.Peek.Key(f) Then
                 f.Tag = "done"
                 Dim act As Action(Of Form) = steps.Dequeue().Value
                 f.BeginInvoke(New Action(Sub()
