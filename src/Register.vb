@@ -20,6 +20,6 @@ Public Class Register
 
     Private Sub Register_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Dim s As New Security
-        If e.CloseReason = CloseReason.UserClosing AndAlso Not s.IsRegistered Then Application.Exit()
+        If e.CloseReason = CloseReason.UserClosing AndAlso Not s.IsRegistered Then End
     End Sub
 End Class

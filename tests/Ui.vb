@@ -45,8 +45,8 @@ Public Module Ui
         thread.Start()
         If Not thread.Join(60000) Then Throw New TimeoutException("The test hung; messages: " & String.Join(" / ", Messages))
         Environment.CurrentDirectory = IO.Path.GetTempPath()
-        If Environment.GetEnvironmentVariable("KEEP") Is Nothing Then IO.Directory.Delete(folder, True)
-        If failure Is Nothing AndAlso failures.Count > 0 Then failure = failures(0)
+        If Environment.GetEnvironmentVariable("KEEP") Is Nothing Then IO.Directory.Delete(folder, True) Else IO.File.WriteAllText(folder & ".txt", String.Join(vbLf, Messages))
+        If failures.Count > 0 Then failure = failures(0)
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
         Assert.True(steps.Count = 0, "A form the test waited for was not shown")
     End Sub

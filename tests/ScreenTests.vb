@@ -1,0 +1,111 @@
+''' <summary>The screens the first commit already had, each job run from Main as a user runs it.</summary>
+Public Class ScreenTests
+    Private Shared Function SetUp() As Main
+        Dim m As Main = MainTests.StartMain()
+        MainTests.AddDoctor(m, "Dr. Mehta")
+        MainTests.AddDoctor(m, "Dr. Shah")
+        MainTests.AddPatient(m, "Asha Rao")
+        MainTests.AddPatient(m, "Ravi Kumar")
+        Return m
+    End Function
+
+    Private Shared Sub Raise(ByVal ctrl As Control, ByVal handler As String, ByVal e As EventArgs)
+        ctrl.GetType.GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public).Invoke(ctrl, {e})
+    End Sub
+
+    ''' <summary>A control of a form by its name, for the parts that several forms share.</summary>
+    Private Shared Function Part(ByVal f As Form, ByVal name As String) As Object
+        Return f.Controls.Find(name, True)(0)
+    End Function
+
+    ''' <summary>Reopens the first report in the history and runs act in its form.</summary>
+    Private Shared Sub Reopen(Of T As Form)(ByVal m As Main, ByVal act As Action(Of T))
+        WhenShown(Of T)(act)
+        m.btnrefresh.PerformClick()
+        m.listhistory.SelectedIndex = 0
+        Press(m.listhistory, Keys.Enter)
+    End Sub
+
+    ''' <summary>
+    ''' A report of a form with a transfer panel: saved for Asha Rao, reopened, updated, moved to
+    ''' Ravi Kumar, Dr. Shah and yesterday, then printed without and with its receipt. Returns the
+    ''' report as reopened after the update and after the transfer, then the printouts.
+    ''' </summary>
+    Private Shared Function TransferFlow(Of T As Form)(ByVal m As Main, ByVal label As Control, ByVal fill As Action(Of T), ByVal update As Action(Of T), ByVal read As Func(Of T, String)) As String()
+        Dim seen As New List(Of String)
+        WhenShown(Of T)(Sub(f)
+                            fill(f)
+                            Part(f, "btnsave").PerformClick()
+                        End Sub)
+        MainTests.OpenNew(m, "Asha Rao", label)
+        Reopen(Of T)(m, Sub(f)
+                            seen.Add(read(f))
+                            update(f)
+                            Part(f, "btnsave").PerformClick()
+                        End Sub)
+        Reopen(Of T)(m, Sub(f)
+                            seen.Add(read(f))
+                            Part(f, "btntransfer").PerformClick()
+                            Part(f, "listpatient").SelectedItem = "Ravi Kumar"
+                            Part(f, "listdoctors").SelectedItem = "Dr. Shah"
+                            Part(f, "testdatetr").Value = Date.Today.AddDays(-1)
+                            Part(f, "btndone").PerformClick()
+                            seen.Add(Part(f, "lblname").Text & "/" & Part(f, "lbldoc").Text & "/" & Part(f, "testdate").Text & "/" & read(f))
+                            Part(f, "btnclose").PerformClick()
+                        End Sub)
+        m.btnrefresh.PerformClick()
+        Assert.Empty(m.listhistory.Items)
+        m.listpatient.SelectedItem = "Ravi Kumar"
+        m.listhistory.SelectedIndex = 0
+        Answer("No")
+        m.btnprintreport.PerformClick()
+        Answer("Yes")
+        m.btnprintreport.PerformClick()
+        Return seen.Concat(Printouts()).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub MaleriaSavesReopensUpdatesTransfersAndPrints()
+        Run(Sub()
+                Dim m As Main = SetUp()
+                Dim seen() As String = TransferFlow(Of Maleria)(m, m.test11, Sub(f) f.txtresult.Text = "Negative", Sub(f) f.txtresult.Text = "P. vivax positive", Function(f) f.txtresult.Text)
+                Assert.Equal({"Negative", "P. vivax positive", "Ravi Kumar/Dr. Shah/" & Date.Today.AddDays(-1).ToString("dd-MMM-yyyy") & "/P. vivax positive"}, seen.Take(3))
+                Assert.Contains("Report: Maleria_RPT.rpt", seen(3))
+                Assert.Contains("| P. vivax positive | Dr. Shah | Ravi Kumar | Female | B +", seen(3))
+                Assert.Contains("Maleria Antigen | 1 |", seen(4))
+                Assert.Contains("Report: Maleria_RPT.rpt", seen(5))
+                Assert.Equal(6, seen.Length)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SickleCellsSavesReopensUpdatesTransfersAndPrints()
+        Run(Sub()
+                Dim m As Main = SetUp()
+                Dim seen() As String = TransferFlow(Of SickleCells)(m, m.test24, Sub(f) f.txtresult.Text = "Not seen", Sub(f) f.txtresult.Text = "Sickling seen", Function(f) f.txtresult.Text)
+                Assert.Equal({"Not seen", "Sickling seen", "Ravi Kumar/Dr. Shah/" & Date.Today.AddDays(-1).ToString("dd-MMM-yyyy") & "/Sickling seen"}, seen.Take(3))
+                Assert.Contains("Report: SickleCells_RPT.rpt", seen(3))
+                Assert.Contains("| Sickling seen | Dr. Shah | Ravi Kumar", seen(3))
+                Assert.Contains("Sickle Cells Test | 1 |", seen(4))
+                Assert.Equal(6, seen.Length)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BiochemicalSavesReopensUpdatesTransfersAndPrintsWithTheChemistryAnalyser()
+        Run(Sub()
+                Dim m As Main = SetUp()
+                WhenShown(Of Analyser)(Sub(f)
+                                           f.txtchemistry.Text = "Erba Chem 5"
+                                           f.btnsave.PerformClick()
+                                       End Sub)
+                Click(m.Label1)
+                Dim seen() As String = TransferFlow(Of Biochemical)(m, m.test21, Sub(f) f.txtglufast.Text = "92", Sub(f) f.txtgt.Text = "31", Function(f) f.txtglufast.Text & "," & f.txtgt.Text)
+                Assert.Equal({"92,", "92,31", "Ravi Kumar/Dr. Shah/" & Date.Today.AddDays(-1).ToString("dd-MMM-yyyy") & "/92,31"}, seen.Take(3))
+                Assert.Contains("txtanalyser: Erba Chem 5", seen(3))
+                Assert.Contains("| 31 | Dr. Shah | Ravi Kumar", seen(3))
+                Assert.Contains("Biochemical Test | 1 |", seen(4))
+                Assert.Equal(6, seen.Length)
+            End Sub)
+    End Sub
+End Class
