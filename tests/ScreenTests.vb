@@ -108,4 +108,124 @@ Public Class ScreenTests
                 Assert.Equal(6, seen.Length)
             End Sub)
     End Sub
+    ''' <summary>Defines a test with two parameters through Define Test Parameters and New Test.</summary>
+    Private Shared Sub DefineWidal(ByVal m As Main)
+        WhenShown(Of TestParameters)(Sub(f)
+                                         WhenShown(Of NewTest)(Sub(n)
+                                                                   n.txttestname.Text = "Widal"
+                                                                   n.txtrate.Text = "150"
+                                                                   n.txtnote.Text = "Tube method"
+                                                                   n.btnadd.PerformClick()
+                                                                   n.btnclose.PerformClick()
+                                                               End Sub)
+                                         Raise(f.lknewtest, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(f.lknewtest.Links(0)))
+                                         f.cbtest.SelectedItem = "Widal"
+                                         For Each p As String In {"S. Typhi O", "S. Typhi H"}
+                                             f.txtpara.Text = p
+                                             f.txtrange.Text = "< 1:80"
+                                             f.btnadd.PerformClick()
+                                         Next
+                                         f.btnclose.PerformClick()
+                                     End Sub)
+        Click(m.Label4)
+    End Sub
+
+    <Fact>
+    Public Sub OtherTestFillsItsParametersSavesReopensUpdatesTransfersAndPrintsItsNote()
+        Run(Sub()
+                Dim m As Main = SetUp()
+                DefineWidal(m)
+                WhenShown(Of Shortcuts)(Sub(f)
+                                            f.txtshortcut.Text = "r1"
+                                            f.txtmeaning.Text = "1:160 (reactive)"
+                                            f.btnadd.PerformClick()
+                                            f.btnclose.PerformClick()
+                                        End Sub)
+                Click(m.Label20)
+                Dim grid As String = Nothing
+                WhenShown(Of OtherTest)(Sub(f)
+                                            f.btnsave.PerformClick()
+                                            f.cbtest.SelectedItem = "Widal"
+                                            grid = f.testDetails(1, 0).Value & "/" & f.testDetails(1, 1).Value & "/" & f.txtrate.Text
+                                            f.testDetails(2, 0).Value = "r1"
+                                            f.testDetails(2, 1).Value = "1:40"
+                                            f.btnsave.PerformClick()
+                                        End Sub)
+                m.listpatient.SelectedItem = "Asha Rao"
+                m.btnothertest.PerformClick()
+                Press(m.listdoctors, Keys.Enter)
+                Assert.Equal("S. Typhi O/S. Typhi H/150", grid)
+                Assert.Equal({"Please select Test!!"}, Messages)
+
+                Reopen(Of OtherTest)(m, Sub(f)
+                                            grid = f.testDetails(2, 0).Value & "/" & f.testDetails(2, 1).Value
+                                            f.testDetails(2, 1).Value = "1:80"
+                                            f.btnsave.PerformClick()
+                                        End Sub)
+                Assert.Equal("1:160 (reactive)/1:40", grid)
+                Reopen(Of OtherTest)(m, Sub(f)
+                                            f.btntransfer.PerformClick()
+                                            f.listpatient.SelectedItem = "Ravi Kumar"
+                                            f.listdoctors.SelectedItem = "Dr. Shah"
+                                            f.btndone.PerformClick()
+                                            grid = f.lblname.Text & "/" & f.lbldoc.Text & "/" & f.testDetails(2, 1).Value
+                                            f.btnclose.PerformClick()
+                                        End Sub)
+                Assert.Equal("Ravi Kumar/Dr. Shah/1:80", grid)
+                m.listpatient.SelectedItem = "Ravi Kumar"
+                m.listhistory.SelectedIndex = 0
+                Answer("No")
+                m.btnprintreport.PerformClick()
+                Dim report As String = Printouts().Single()
+                Assert.Contains("txttitle: Widal", report)
+                Assert.Contains("Parameter Note: Tube method", report)
+                Assert.Contains("Parameter PName: Ravi Kumar", report)
+                Assert.Contains("Parameter DocName: Dr. Shah", report)
+                Assert.Contains("Parameter LabNo: 1", report)
+                Assert.Contains("1:160 (reactive)" & Environment.NewLine & "---", report)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CustomizedTestKeepsALongResultWholeAndPrintsItsTitleOnReportAndBill()
+        Run(Sub()
+                Dim m As Main = SetUp()
+                Dim result As String = String.Join(" ", Enumerable.Repeat("Growth of Klebsiella;", 15))
+                WhenShown(Of CustomizedTest)(Sub(f)
+                                                 f.txttitle.Text = "Pus Culture"
+                                                 f.txtresult.Text = result
+                                                 f.btnsave.PerformClick()
+                                             End Sub)
+                m.listpatient.SelectedItem = "Asha Rao"
+                m.btncustom.PerformClick()
+                Press(m.listdoctors, Keys.Enter)
+                Dim seen As String = Nothing
+                Reopen(Of CustomizedTest)(m, Sub(f)
+                                                 seen = f.txtresult.Text
+                                                 f.txttitle.Text = "Pus Culture & Sensitivity"
+                                                 f.btnsave.PerformClick()
+                                             End Sub)
+                Assert.True(result.Length > 250)
+                Assert.Equal(result, seen)
+                Reopen(Of CustomizedTest)(m, Sub(f)
+                                                 f.btntransfer.PerformClick()
+                                                 f.listpatient.SelectedItem = "Ravi Kumar"
+                                                 f.btndone.PerformClick()
+                                                 seen = f.lblname.Text & "/" & f.txttitle.Text
+                                                 f.btnclose.PerformClick()
+                                             End Sub)
+                Assert.Equal("Ravi Kumar/Pus Culture & Sensitivity", seen)
+                m.listpatient.SelectedItem = "Ravi Kumar"
+                m.listhistory.SelectedIndex = 0
+                Answer("Yes")
+                m.btnprintreport.PerformClick()
+                m.btnprintbill.PerformClick()
+                Dim printed() As String = Printouts()
+                Assert.Contains("txttitle: Pus Culture & Sensitivity", printed(0))
+                Assert.Contains("Report: CustomizedReport.rpt", printed(1))
+                Assert.Contains("txttitle: Pus Culture & Sensitivity", printed(1))
+                Assert.Contains("Parameter Result: " & result, printed(1))
+                Assert.Contains("txttitle: Pus Culture & Sensitivity", printed(2))
+            End Sub)
+    End Sub
 End Class
