@@ -19,9 +19,9 @@ Public Class PrintConfigure
             ' letterhead. An empty table returns Nothing, so ToString throws and the error is
             ' shown.
             If cmd.ExecuteScalar.ToString = "Blank" Then
-                rbblank.Select()
+                rbblank.Checked = True
             Else
-                rbletterhead.Select()
+                rbletterhead.Checked = True
             End If
             con.Close()
         Catch ex As Exception

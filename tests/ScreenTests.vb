@@ -228,4 +228,161 @@ Public Class ScreenTests
                 Assert.Contains("txttitle: Pus Culture & Sensitivity", printed(2))
             End Sub)
     End Sub
+    <Fact>
+    Public Sub NewTestAndTestParametersAddEditAndRemoveTestsAndParameters()
+        Run(Sub()
+                Dim m As Main = MainTests.StartMain()
+                Dim note As String = Nothing
+                Dim u As New Utilities
+                WhenShown(Of TestParameters)(Sub(f)
+                                                 WhenShown(Of NewTest)(Sub(n)
+                                                                           n.btnadd.PerformClick()
+                                                                           n.txttestname.Text = "Dengue Test"
+                                                                           n.txtrate.Text = "90"
+                                                                           n.btnadd.PerformClick()
+                                                                           n.txttestname.Text = "Widal"
+                                                                           n.txtnote.Text = "Tube method"
+                                                                           n.btnadd.PerformClick()
+                                                                           n.testDetails(1, 0).Value = "Widal Slide"
+                                                                           n.testDetails(2, 0).Value = "175"
+                                                                           Raise(n.testDetails, "OnCellEndEdit", New DataGridViewCellEventArgs(2, 0))
+                                                                           Raise(n.testDetails, "OnCellClick", New DataGridViewCellEventArgs(1, 0))
+                                                                           note = n.txtnote.Text
+                                                                           n.txtnote.Text = "Slide method"
+                                                                           n.btnsave.PerformClick()
+                                                                           n.btnclose.PerformClick()
+                                                                       End Sub)
+                                                 Raise(f.lknewtest, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(f.lknewtest.Links(0)))
+                                                 f.cbtest.SelectedItem = "Widal Slide"
+                                                 For Each p As String In {"S. Typhi O", "S. Typhi H"}
+                                                     f.txtpara.Text = p
+                                                     f.txtrange.Text = "< 1:80"
+                                                     f.btnadd.PerformClick()
+                                                 Next
+                                                 f.testDetails(2, 0).Value = "< 1:40"
+                                                 Raise(f.testDetails, "OnCellEndEdit", New DataGridViewCellEventArgs(2, 0))
+                                                 Dim row As DataGridViewRow = f.testDetails.Rows(1)
+                                                 f.testDetails.Rows.Remove(row)
+                                                 Answer("Yes")
+                                                 Raise(f.testDetails, "OnUserDeletedRow", New DataGridViewRowEventArgs(row))
+                                                 f.cbtest.SelectedIndex = -1
+                                                 f.cbtest.SelectedItem = "Widal Slide"
+                                                 note &= "/" & f.testDetails.Rows.Cast(Of DataGridViewRow).Count(Function(r) r.Cells(1).Value IsNot Nothing) & "/" & f.testDetails(1, 0).Value & " " & f.testDetails(2, 0).Value
+                                                 f.btnclose.PerformClick()
+                                             End Sub)
+                Click(m.Label4)
+                Assert.Equal("Tube method/1/S. Typhi O < 1:40", note)
+                Assert.Equal({"Please enter Test Name & Rate", "Test Name already exists!!", "Do you really want to remove this Parameter?"}, Messages)
+                Assert.True(u.IsDefinedTest("Widal Slide"))
+                Assert.Equal("175", New OtherTest().GetTestRate("Widal Slide"))
+                Assert.Equal("Slide method", New OtherTest().GetNote("Widal Slide"))
+
+                WhenShown(Of TestParameters)(Sub(f)
+                                                 WhenShown(Of NewTest)(Sub(n)
+                                                                           Dim row As DataGridViewRow = n.testDetails.Rows(0)
+                                                                           n.testDetails.Rows.Remove(row)
+                                                                           Answer("Yes")
+                                                                           Raise(n.testDetails, "OnUserDeletedRow", New DataGridViewRowEventArgs(row))
+                                                                           n.btnclose.PerformClick()
+                                                                       End Sub)
+                                                 Raise(f.lknewtest, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(f.lknewtest.Links(0)))
+                                                 f.btnclose.PerformClick()
+                                             End Sub)
+                Click(m.Label4)
+                Assert.False(u.IsDefinedTest("Widal Slide"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TestRatesListsAndEditsARateThatTheNextReportUses()
+        Run(Sub()
+                Dim m As Main = SetUp()
+                Dim listed As Integer
+                WhenShown(Of TestRates)(Sub(f)
+                                            listed = f.testDetails.Rows.Cast(Of DataGridViewRow).Count(Function(r) r.Cells(1).Value IsNot Nothing)
+                                            Dim row As DataGridViewRow = f.testDetails.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(1).Value = "Dengue Test")
+                                            row.Cells(2).Value = "350"
+                                            Raise(f.testDetails, "OnCellEndEdit", New DataGridViewCellEventArgs(2, row.Index))
+                                            f.btnclose.PerformClick()
+                                        End Sub)
+                Click(m.Label5)
+                Assert.Equal(31, listed)
+                Dim rate As String = Nothing
+                WhenShown(Of Dengue)(Sub(f)
+                                         rate = f.txtrate.Text
+                                         f.btnclose.PerformClick()
+                                     End Sub)
+                MainTests.OpenNew(m, "Asha Rao", m.test27)
+                Assert.Equal("350", rate)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrintConfigurationIsReadBackAndBlankPrintsTheLabsHead()
+        Run(Sub()
+                Dim m As Main = SetUp()
+                Dim shown As String = Nothing
+                WhenShown(Of PrintConfigure)(Sub(f)
+                                                 shown = f.rbletterhead.Checked.ToString
+                                                 f.rbblank.Checked = True
+                                                 f.btnsave.PerformClick()
+                                             End Sub)
+                Click(m.Label23)
+                WhenShown(Of PrintConfigure)(Sub(f)
+                                                 shown &= "/" & f.rbblank.Checked.ToString
+                                                 f.Close()
+                                             End Sub)
+                Click(m.Label23)
+                Assert.Equal("True/True", shown)
+                Assert.Equal("Blank", New Utilities().GetPrintPref)
+                WhenShown(Of Maleria)(Sub(f)
+                                          f.txtresult.Text = "Negative"
+                                          f.btnsaveprint.PerformClick()
+                                      End Sub)
+                Answer("No")
+                MainTests.OpenNew(m, "Asha Rao", m.test11)
+                Assert.Contains("Subreport Report: ReportHead.rpt" & Environment.NewLine & "Table Lab" & Environment.NewLine & "LabTitle" & Environment.NewLine & "Pathology Laboratory", Printouts().Single())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReportsShowEachTypeInTheViewerAndRefuseAMissingChoice()
+        Run(Sub()
+                Dim m As Main = SetUp()
+                WhenShown(Of Prothrombin)(Sub(f)
+                                              f.txtresult.Text = "14 seconds"
+                                              f.btnsave.PerformClick()
+                                          End Sub)
+                MainTests.OpenNew(m, "Asha Rao", m.test9)
+                Dim shown As New List(Of String)
+                WhenShown(Of Reports)(Sub(f)
+                                          f.btngetit.PerformClick()
+                                          For Each choice In {(0, "Dr. Mehta"), (1, "B +"), (2, ""), (3, "All"), (4, "")}
+                                              f.cbreporttype.SelectedIndex = choice.Item1
+                                              If choice.Item2 <> "" Then f.cbdocbg.SelectedItem = choice.Item2
+                                              f.btngetit.PerformClick()
+                                              shown.Add(f.CrystalReportViewer1.Text)
+                                          Next
+                                          f.cbreporttype.SelectedIndex = 0
+                                          f.cbdocbg.SelectedIndex = 1
+                                          f.btngetit.PerformClick()
+                                          f.btnclose.PerformClick()
+                                      End Sub)
+                Click(m.Label19)
+                Assert.Equal({"Please Select Report Type", "Please Select Doctor"}, Messages)
+                Dim today As String = Date.Today.ToString("dd-MMM-yyyy")
+                Assert.Contains("Report: DocPatient_Count.rpt", shown(0))
+                Assert.Contains("txtdaterange: From : " & today & " To : " & today, shown(0))
+                Assert.Contains("Prothrombin Time | 1 |", shown(0))
+                Assert.Contains("Report: Patient_List.rpt", shown(1))
+                Assert.Contains("Asha Rao | Female | 12 Hill Road", shown(1))
+                Assert.Contains("Ravi Kumar", shown(1))
+                Assert.Contains("Report: TestWise.rpt", shown(2))
+                Assert.Contains("Prothrombin Time | 1 |", shown(2))
+                Assert.Contains("Report: DoctorWise.rpt", shown(3))
+                Assert.Contains("| Asha Rao | Dr. Mehta | 0", shown(3))
+                Assert.Contains("Report: Header_RPT.rpt", shown(4))
+                Assert.Contains("Pathology Laboratory", shown(4))
+            End Sub)
+    End Sub
 End Class

@@ -84,6 +84,9 @@ Public Module Ui
 
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            ' Mono's finalizer of a dialog left undisposed touches its owner, which the test may have
+            ' disposed by then, and that takes the whole run down.
+            GC.SuppressFinalize(f)
             If Not f.Visible OrElse f.Tag Is "done" Then Continue For
             If f.GetType.Name = "MessageBoxForm" Then
                 f.Tag = "done"
