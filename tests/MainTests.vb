@@ -102,4 +102,29 @@ Public Class MainTests
                 Assert.Equal(1L, New Utilities().GetNextTestId("OtherTests", "Prothrombin Time"))
             End Sub)
     End Sub
+    <Fact>
+    Public Sub RemovingAReportLeavesOtherReportsWithTheSameIdAlone()
+        Run(Sub()
+                Dim m As Main = StartMain()
+                AddDoctor(m, "Dr. Mehta")
+                AddPatient(m, "Asha Rao")
+                WhenShown(Of Prothrombin)(Sub(f) f.btnsave.PerformClick())
+                OpenNew(m, "Asha Rao", m.test9)
+                WhenShown(Of Dengue)(Sub(f) f.btnsave.PerformClick())
+                OpenNew(m, "Asha Rao", m.test27)
+                WhenShown(Of Biochemical)(Sub(f) f.btnsave.PerformClick())
+                OpenNew(m, "Asha Rao", m.test21)
+                m.btnrefresh.PerformClick()
+                For Each name As String In {"Dengue Test", "Biochemical Test"}
+                    m.listhistory.SelectedItem = m.listhistory.Items.Cast(Of String).First(Function(h) h.Contains(name))
+                    Answer("Yes")
+                    Press(m.listhistory, Keys.Delete)
+                Next
+                Assert.Equal({"Prothrombin Time"}, m.listhistory.Items.Cast(Of String).Select(Function(h) h.Split("|"c)(1)))
+                Dim u As New Utilities
+                Assert.Equal(2L, u.GetNextTestId("OtherTests", "Prothrombin Time"))
+                Assert.Equal(1L, u.GetNextTestId("OtherTests", "Dengue Test"))
+                Assert.Equal(1L, u.GetNextTestId("Biochemical"))
+            End Sub)
+    End Sub
 End Class

@@ -39,6 +39,30 @@ Public Class TestFormTests
     End Sub
 
     <Fact>
+    Public Sub EachSingleResultTestOpensFromItsLabelAndSavesUnderItsOwnName()
+        Run(Sub()
+                Dim m As Main = MainTests.StartMain()
+                MainTests.AddDoctor(m, "Dr. Mehta")
+                MainTests.AddPatient(m, "Asha Rao")
+                Dim opened As New List(Of String)
+                Dim labels = Enumerable.Range(1, 29).Except({11, 21, 24, 26}).Select(Function(i) m.Controls.Find("test" & i, True)(0)).ToList()
+                For Each label As Control In labels
+                    WhenShown(Of SingleResultTest)(Sub(f)
+                                                       opened.Add(f.Text)
+                                                       f.txtresult.Text = "Normal"
+                                                       f.btnsave.PerformClick()
+                                                   End Sub)
+                    MainTests.OpenNew(m, "Asha Rao", label)
+                Next
+                m.btnrefresh.PerformClick()
+                Assert.Empty(Messages)
+                Assert.Equal(25, opened.Distinct().Count())
+                Assert.Equal(opened.OrderBy(Function(n) n), m.listhistory.Items.Cast(Of String).Select(Function(h) h.Split("|"c)(1)).OrderBy(Function(n) n))
+                Assert.All(m.listhistory.Items.Cast(Of String), Sub(h) Assert.StartsWith("1|", h))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TheBloodGroupFormSavesAndPrintsTheChosenGroup()
         Run(Sub()
                 Dim m As Main = MainTests.StartMain()
