@@ -74,7 +74,9 @@ Public Class ScreenTests
                 Assert.Contains("| P. vivax positive | Dr. Shah | Ravi Kumar | Female | B +", seen(3))
                 Assert.Contains("Maleria Antigen | 1 |", seen(4))
                 Assert.Contains("Report: Maleria_RPT.rpt", seen(5))
-                Assert.Equal(6, seen.Length)
+                m.btnprintbill.PerformClick()
+                Assert.Contains("Maleria Antigen | 1 |", Printouts()(3))
+                Assert.Equal({"Do you want print receipt?", "Do you want print receipt?"}, Messages)
             End Sub)
     End Sub
 
