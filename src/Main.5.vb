@@ -69,9 +69,10 @@ Partial Public Class Main
         Dim parts() As String = item.Split("|"c)
         Dim testid As Long = CLng(parts(0))
         Dim testname As String = parts(1)
+        Dim table As String = u.GetTableName(testname)
         If u.IsDefinedTest(testname) Then
             u.RemoveDefinedTest(testname, testid)
-        ElseIf u.GetTableName(testname) = "OtherTests" Then
+        ElseIf table = "OtherTests" Then
             ' OtherTests holds many tests, each numbering its own ids.
             con = New OleDbConnection(u.DBStr)
             cmd = New OleDbCommand("Delete from [OtherTests] Where TestId=@testid and TestName=@testname", con)
@@ -86,7 +87,7 @@ Partial Public Class Main
                 MsgBox(ex.ToString)
             End Try
         Else
-            u.RemoveTest(u.GetTableName(testname), testid)
+            u.RemoveTest(table, testid)
         End If
         u.RemoveTestHistory(testname, testid)
     End Sub
