@@ -26,6 +26,13 @@ Partial Public Class ASR
 
     Private Sub ASR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim ut As New Utilities
+        ' Mono scales the table with the font but not its absolute columns and rows; as shares of the table they keep every field inside it.
+        For Each style As ColumnStyle In TableLayoutPanel1.ColumnStyles
+            style.SizeType = SizeType.Percent
+        Next
+        For Each style As RowStyle In TableLayoutPanel1.RowStyles
+            style.SizeType = SizeType.Percent
+        Next
         If lblaction.Text = "Edit" Then
             txtrate.Text = ut.GetTestRate(TestName, lbltestid.Text, lblname.Text)
         Else

@@ -3,6 +3,10 @@ Partial Public Class Main
 
     Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim u As New Utilities, r As Register, s As New Security
+        ' Mono scales the menu bar with the font but not its absolute columns; as shares of the bar they keep every link inside it.
+        For Each style As ColumnStyle In TableLayoutPanel2.ColumnStyles
+            style.SizeType = SizeType.Percent
+        Next
         Me.Text = Me.Text & " | " & u.GetLabName
 
         u.GetPatients(Me.listpatient)

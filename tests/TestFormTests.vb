@@ -90,6 +90,7 @@ Public Class TestFormTests
                 MainTests.AddPatient(m, "Asha Rao")
                 MainTests.AddPatient(m, "Ravi Kumar")
                 WhenShown(Of ASR)(Sub(f)
+                                      Assert.All(f.TableLayoutPanel1.Controls.Cast(Of Control), Sub(c) Assert.True(f.TableLayoutPanel1.ClientRectangle.Contains(c.Bounds), c.Name & " " & c.Bounds.ToString))
                                       f.txtculture.Text = "Urine"
                                       f.txtorg.Text = "E. coli"
                                       f.t1.Text = "S"
