@@ -52,10 +52,12 @@ Partial Public Class ASR
         Next
         If lblaction.Text = "New" Then
             If Not SaveReport() Then Exit Sub
-            SaveTestHistory()
+            ut.SaveTestHistory(TestName, lbltestid.Text, testdate.Text, lblname.Text, lbldoc.Text, txtlabno.Text)
+            ut.SaveTestBillHistory(TestName, lbltestid.Text, testdate.Text, lblname.Text, lbldoc.Text, txtrate.Text)
         ElseIf lblaction.Text = "Edit" Then
             If Not UpdateReport() Then Exit Sub
-            UpdateTestHistory()
+            ut.UpdateTestHistory(TestName, lbltestid.Text, testdate.Text, lblname.Text, txtlabno.Text)
+            ut.UpdateTestBillHistory(TestName, lbltestid.Text, testdate.Text, lblname.Text, lbldoc.Text, txtrate.Text)
         Else
             Exit Sub
         End If
@@ -97,47 +99,6 @@ Partial Public Class ASR
         End Try
         Return True
     End Function
-
-    Public Sub SaveTestHistory()
-        Dim ut As New Utilities
-        con = New OleDbConnection(ut.DBStr)
-        cmd = New OleDbCommand("Insert into [TestHistory](TestName,TestId,TestDate,PatientName,DocName,LabNo) values (@testname,@testid,@testdate,@pname,@dname,@labno)", con)
-        cmd.Parameters.Add("@testname", OleDbType.VarChar).Value = TestName
-        cmd.Parameters.Add("@testid", OleDbType.BigInt).Value = CLng(lbltestid.Text)
-        cmd.Parameters.Add("@testdate", OleDbType.Date).Value = testdate.Text
-        cmd.Parameters.Add("@pname", OleDbType.VarChar).Value = lblname.Text
-        cmd.Parameters.Add("@dname", OleDbType.VarChar).Value = lbldoc.Text
-        cmd.Parameters.Add("@labno", OleDbType.Numeric).Value = txtlabno.Text
-        Try
-            con.Open()
-            cmd.ExecuteNonQuery()
-            con.Close()
-        Catch ex As Exception
-            MsgBox(ex.ToString)
-            con.Close()
-        End Try
-        ut.SaveTestBillHistory(TestName, lbltestid.Text, testdate.Text, lblname.Text, lbldoc.Text, txtrate.Text)
-    End Sub
-
-    Public Sub UpdateTestHistory()
-        Dim ut As New Utilities
-        con = New OleDbConnection(ut.DBStr)
-        cmd = New OleDbCommand("Update [TestHistory] SET TestDate=@testdate, LabNo=@labno where PatientName=@pname and TestId=@testid and TestName=@testname", con)
-        cmd.Parameters.Add("@testdate", OleDbType.Date).Value = testdate.Text
-        cmd.Parameters.Add("@labno", OleDbType.Numeric).Value = txtlabno.Text
-        cmd.Parameters.Add("@pname", OleDbType.VarChar).Value = lblname.Text
-        cmd.Parameters.Add("@testid", OleDbType.BigInt).Value = CLng(lbltestid.Text)
-        cmd.Parameters.Add("@testname", OleDbType.VarChar).Value = TestName
-        Try
-            con.Open()
-            cmd.ExecuteNonQuery()
-            con.Close()
-        Catch ex As Exception
-            MsgBox(ex.ToString)
-            con.Close()
-        End Try
-        ut.UpdateTestBillHistory(TestName, lbltestid.Text, testdate.Text, lblname.Text, lbldoc.Text, txtrate.Text)
-    End Sub
 
     Public Sub OpenForEdit(ByVal testid As String, ByVal patientname As String)
         Dim ut As New Utilities

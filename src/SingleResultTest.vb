@@ -38,13 +38,15 @@ Partial Public MustInherit Class SingleResultTest
 
         If Me.lblaction.Text = "New" Then
             If SaveReport() Then
-                SaveTestHistory()
+                util.SaveTestHistory(TestName, Me.lbltestid.Text, Me.testdate.Text, Me.lblname.Text, Me.lbldoc.Text, Me.txtlabno.Text)
+                util.SaveTestBillHistory(TestName, Me.lbltestid.Text, Me.testdate.Text, Me.lblname.Text, Me.lbldoc.Text, Me.txtrate.Text)
             Else
                 Exit Sub
             End If
         ElseIf Me.lblaction.Text = "Edit" Then
             If UpdateReport() Then
-                UpdateTestHistory()
+                util.UpdateTestHistory(TestName, Me.lbltestid.Text, Me.testdate.Text, Me.lblname.Text, Me.txtlabno.Text)
+                util.UpdateTestBillHistory(TestName, Me.lbltestid.Text, Me.testdate.Text, Me.lblname.Text, Me.lbldoc.Text, Me.txtrate.Text)
             Else
                 Exit Sub
             End If
@@ -85,47 +87,6 @@ Partial Public MustInherit Class SingleResultTest
         End Try
         Return True
     End Function
-
-    Sub SaveTestHistory()
-        Dim util As New Utilities
-        con = New OleDbConnection(util.DBStr)
-        cmd = New OleDbCommand("Insert into [TestHistory](TestName,TestId,TestDate,PatientName,DocName,LabNo) values (@testname,@testid,@testdate,@pname,@dname,@labno)", con)
-        cmd.Parameters.Add("@testname", OleDbType.VarChar).Value = TestName
-        cmd.Parameters.Add("@testid", OleDbType.BigInt).Value = CLng(Me.lbltestid.Text)
-        cmd.Parameters.Add("@testdate", OleDbType.Date).Value = Me.testdate.Text
-        cmd.Parameters.Add("@pname", OleDbType.VarChar).Value = Me.lblname.Text
-        cmd.Parameters.Add("@dname", OleDbType.VarChar).Value = Me.lbldoc.Text
-        cmd.Parameters.Add("@labno", OleDbType.Numeric).Value = Me.txtlabno.Text
-        Try
-            con.Open()
-            cmd.ExecuteNonQuery()
-            con.Close()
-        Catch ex As Exception
-            MsgBox(ex.ToString)
-            con.Close()
-        End Try
-        util.SaveTestBillHistory(TestName, Me.lbltestid.Text, Me.testdate.Text, Me.lblname.Text, Me.lbldoc.Text, Me.txtrate.Text)
-    End Sub
-
-    Sub UpdateTestHistory()
-        Dim util As New Utilities
-        con = New OleDbConnection(util.DBStr)
-        cmd = New OleDbCommand("Update [TestHistory] SET TestDate=@testdate, LabNo=@labno where PatientName=@pname and TestId=@testid and TestName=@testname", con)
-        cmd.Parameters.Add("@testdate", OleDbType.Date).Value = Me.testdate.Text
-        cmd.Parameters.Add("@labno", OleDbType.Numeric).Value = Me.txtlabno.Text
-        cmd.Parameters.Add("@pname", OleDbType.VarChar).Value = Me.lblname.Text
-        cmd.Parameters.Add("@testid", OleDbType.BigInt).Value = CLng(Me.lbltestid.Text)
-        cmd.Parameters.Add("@testname", OleDbType.VarChar).Value = TestName
-        Try
-            con.Open()
-            cmd.ExecuteNonQuery()
-            con.Close()
-        Catch ex As Exception
-            MsgBox(ex.ToString)
-            con.Close()
-        End Try
-        util.UpdateTestBillHistory(TestName, Me.lbltestid.Text, Me.testdate.Text, Me.lblname.Text, Me.lbldoc.Text, Me.txtrate.Text)
-    End Sub
 
     Public Sub OpenForEdit(ByVal testid As String, ByVal patientname As String)
         Dim util As New Utilities

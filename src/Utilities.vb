@@ -150,6 +150,43 @@ Public Class Utilities
             con.Close()
         End Try
     End Sub
+    Sub SaveTestHistory(ByVal testName As String, ByVal testId As String, ByVal testDate As String, ByVal patient As String, ByVal docName As String, ByVal labNo As String)
+        Dim query As String = "Insert into [TestHistory](TestName,TestId,TestDate,PatientName,DocName,LabNo) values (@testname,@testid,@testdate,@pname,@dname,@labno)"
+        con = New OleDbConnection(DBStr)
+        cmd = New OleDbCommand(query, con)
+        cmd.Parameters.Add("@testname", OleDbType.VarChar).Value = testName
+        cmd.Parameters.Add("@testid", OleDbType.BigInt).Value = CLng(testId)
+        cmd.Parameters.Add("@testdate", OleDbType.Date).Value = testDate
+        cmd.Parameters.Add("@pname", OleDbType.VarChar).Value = patient
+        cmd.Parameters.Add("@dname", OleDbType.VarChar).Value = docName
+        cmd.Parameters.Add("@labno", OleDbType.Numeric).Value = labNo
+        Try
+            con.Open()
+            cmd.ExecuteNonQuery()
+            con.Close()
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+            con.Close()
+        End Try
+    End Sub
+    Sub UpdateTestHistory(ByVal testName As String, ByVal testId As String, ByVal testDate As String, ByVal patient As String, ByVal labNo As String)
+        Dim query As String = "Update [TestHistory] SET TestDate=@testdate, LabNo=@labno where PatientName=@pname and TestId=@testid and TestName=@testname"
+        con = New OleDbConnection(DBStr)
+        cmd = New OleDbCommand(query, con)
+        cmd.Parameters.Add("@testdate", OleDbType.Date).Value = testDate
+        cmd.Parameters.Add("@labno", OleDbType.Numeric).Value = labNo
+        cmd.Parameters.Add("@pname", OleDbType.VarChar).Value = patient
+        cmd.Parameters.Add("@testid", OleDbType.BigInt).Value = CLng(testId)
+        cmd.Parameters.Add("@testname", OleDbType.VarChar).Value = testName
+        Try
+            con.Open()
+            cmd.ExecuteNonQuery()
+            con.Close()
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+            con.Close()
+        End Try
+    End Sub
     Function AlreadyRunning() As Boolean
         Dim curProcess As Process = Process.GetCurrentProcess()
         Dim curName As String = curProcess.ProcessName
