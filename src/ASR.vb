@@ -157,6 +157,16 @@ Partial Public Class ASR
     End Sub
 
     Private Sub btndone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndone.Click
+        ' A new report has no rows to move yet: it takes the chosen patient, doctor and date, and
+        ' Save inserts it under them.
+        If lblaction.Text = "New" Then
+            lblname.Text = listpatient.SelectedItem
+            lblgender.Text = New Utilities().GetPatientGender(lblname.Text)
+            lbldoc.Text = listdoctors.SelectedItem
+            testdate.Value = testdatetr.Value
+            paneltransfer.Visible = False
+            Exit Sub
+        End If
         UpdateTransfer()
         OpenForEdit(lbltestidtr.Text, listpatient.SelectedItem)
     End Sub
@@ -210,7 +220,7 @@ Partial Public Class ASR
             Dim labno As CrystalDecisions.CrystalReports.Engine.TextObject = rpt.ReportDefinition.ReportObjects("txtlabno")
             labno.Text = ut.GetLabNo(CStr(testid), TestName, CDate(row("TestDate").ToString))
             rpt.SetDataSource(ds)
-            rpt.SetDatabaseLogon("Admin", "<db-password>")
+            rpt.SetDatabaseLogon("Admin", My.Settings.DBPassword)
             rpt.VerifyDatabase()
             rpt.Refresh()
             rpt.PrintToPrinter(1, False, 0, 0)

@@ -342,10 +342,6 @@ Public Class Biochemical
         listdoctors.SelectedItem = lbldoc.Text
         lbltestidtr.Text = lbltestid.Text
         testdatetr.Text = testdate.Text
-
-        ' After a transfer the report already exists, so Save must take the Update path rather
-        ' than insert a second row.
-        lblaction.Text = "Edit"
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -353,6 +349,16 @@ Public Class Biochemical
     End Sub
 
     Private Sub btndone_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btndone.Click
+        ' A new report has no rows to move yet: it takes the chosen patient, doctor and date, and
+        ' Save inserts it under them.
+        If lblaction.Text = "New" Then
+            lblname.Text = listpatient.SelectedItem
+            lblgender.Text = New Utilities().GetPatientGender(lblname.Text)
+            lbldoc.Text = listdoctors.SelectedItem
+            testdate.Value = testdatetr.Value
+            paneltransfer.Visible = False
+            Exit Sub
+        End If
         UpdateTransfer()
         ' This reloads the report under the newly selected patient, so the gender label and later
         ' saves use the new name. UpdateTestHistory matches on PatientName, so it then finds the
@@ -477,7 +483,7 @@ Public Class Biochemical
             txtoblabno.Text = ut.GetLabNo(CStr(testid), "Biochemical Test", CDate(myCurrentRow("TestDate").ToString))
 
             rpt.SetDataSource(myDS)
-            rpt.SetDatabaseLogon("Admin", "YOUR_DB_PASSWORD")
+            rpt.SetDatabaseLogon("Admin", My.Settings.DBPassword)
             rpt.VerifyDatabase()
             rpt.Refresh()
             ' This prints one copy, uncollated. Start and end pages of 0 print every page.

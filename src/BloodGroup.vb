@@ -60,7 +60,7 @@ Public Class BloodGroup
                 rpt.OpenSubreport("ReportHead.rpt").SetDataSource(head)
             End If
             rpt.SetDataSource(ds)
-            rpt.SetDatabaseLogon("Admin", "<db-password>")
+            rpt.SetDatabaseLogon("Admin", My.Settings.DBPassword)
             rpt.VerifyDatabase()
             rpt.Refresh()
             rpt.PrintToPrinter(1, False, 0, 0)

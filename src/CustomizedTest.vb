@@ -257,6 +257,16 @@ Public Class CustomizedTest
     End Sub
 
     Private Sub btndone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndone.Click
+        ' A new report has no rows to move yet: it takes the chosen patient, doctor and date, and
+        ' Save inserts it under them.
+        If lblaction.Text = "New" Then
+            lblname.Text = CStr(listpatient.SelectedItem)
+            lblgender.Text = New Utilities().GetPatientGender(lblname.Text)
+            lbldoc.Text = CStr(listdoctors.SelectedItem)
+            testdate.Value = testdatetr.Value
+            paneltransfer.Visible = False
+            Exit Sub
+        End If
         UpdateTransfer()
         ' The form is reloaded under the transferred patient, which also switches it to edit mode.
         OpenForEdit(Me.lbltestidtr.Text, CStr(listpatient.SelectedItem))
@@ -340,7 +350,7 @@ Public Class CustomizedTest
             con.Open()
             da.Fill(ds1, "Lab")
             r.SetDataSource(ds1)
-            r.SetDatabaseLogon("Admin", "<db-password>")
+            r.SetDatabaseLogon("Admin", My.Settings.DBPassword)
             r.VerifyDatabase()
             r.Refresh()
             con.Close()

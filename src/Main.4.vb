@@ -89,6 +89,9 @@ Partial Public Class Main
                 btnaddpatient_Click(sender, e)
             ElseIf lblaction.Text = "Edit" Then
                 UpdatePatient()
+                ' A failed update leaves the panel enabled, and the typed values stay in Edit mode
+                ' for another try.
+                If panelpatient.Enabled Then Exit Sub
                 u.GetPatients(listpatient)
                 btnaddpatient_Click(sender, e)
             End If

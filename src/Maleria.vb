@@ -260,6 +260,16 @@ Public Class Maleria
     End Sub
 
     Private Sub btndone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndone.Click
+        ' A new report has no rows to move yet: it takes the chosen patient, doctor and date, and
+        ' Save inserts it under them.
+        If Me.lblaction.Text = "New" Then
+            Me.lblname.Text = Me.listpatient.SelectedItem
+            Me.lblgender.Text = New Utilities().GetPatientGender(Me.lblname.Text)
+            Me.lbldoc.Text = Me.listdoctors.SelectedItem
+            Me.testdate.Value = Me.testdatetr.Value
+            Me.paneltransfer.Visible = False
+            Exit Sub
+        End If
         UpdateTransfer()
         ' Reopens the record under the chosen patient so the form shows the transferred date,
         ' patient and doctor.
@@ -372,7 +382,7 @@ Public Class Maleria
             labno.Text = util.GetLabNo(CStr(testid), "Maleria Antigen", CDate(row("TestDate").ToString))
 
             rpt.SetDataSource(ds)
-            rpt.SetDatabaseLogon("Admin", "<db-password>")
+            rpt.SetDatabaseLogon("Admin", My.Settings.DBPassword)
             rpt.VerifyDatabase()
             rpt.Refresh()
             ' Prints one uncollated copy; start and end page 0 print all pages.

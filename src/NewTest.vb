@@ -70,9 +70,10 @@ Public Class NewTest
     Function ExistTestMaster(ByVal testname As String) As Boolean
         Dim ret_val As Boolean = False
         Dim conn As New OleDb.OleDbConnection(uti.DBStr)
-        Dim cmd As OleDb.OleDbCommand = New OleDb.OleDbCommand("Select TestName from [TestMaster] where TestName=@name", conn)
+        Dim cmd As OleDb.OleDbCommand = New OleDb.OleDbCommand("Select TestName from [TestMaster] where TestName=@name union Select TestName from [DefinedTestMaster] where TestName=@defined", conn)
         Dim rd As OleDb.OleDbDataReader
         cmd.Parameters.Add("@name", OleDbType.VarChar).Value = testname
+        cmd.Parameters.Add("@defined", OleDbType.VarChar).Value = testname
 
         Try
             conn.Open()
@@ -99,19 +100,19 @@ Public Class NewTest
         If (txttestname.Text = Nothing) Or (txtrate.Text = Nothing) Then
             MsgBox("Please enter Test Name & Rate", MsgBoxStyle.Information)
         Else
-            ' The duplicate check reads TestMaster, while the insert below writes
-            ' DefinedTestMaster.
+            ' The duplicate check reads TestMaster and DefinedTestMaster, which the insert below
+            ' writes.
             If (ExistTestMaster(txttestname.Text) = True) Then
                 MsgBox("Test Name already exists!!", MsgBoxStyle.Information)
             Else
                 Dim conn As New OleDb.OleDbConnection(uti.DBStr)
                 Dim cmd As OleDb.OleDbCommand = New OleDb.OleDbCommand("Insert into [DefinedTestMaster](TestName,TableName,TestRate,[Note]) values(@name,@table,@rate,@note)", conn)
-                cmd.Parameters.Add("@name", OleDbType.VarChar).Value = txttestname.Text
-                ' Every test added here gets the same TableName value.
-                cmd.Parameters.Add("@table", OleDbType.VarChar).Value = "DefineTestParameterValue"
-                cmd.Parameters.Add("@rate", OleDbType.Double).Value = CDbl(txtrate.Text)
-                cmd.Parameters.Add("@note", OleDbType.VarChar).Value = txtnote.Text
                 Try
+                    cmd.Parameters.Add("@name", OleDbType.VarChar).Value = txttestname.Text
+                    ' Every test added here gets the same TableName value.
+                    cmd.Parameters.Add("@table", OleDbType.VarChar).Value = "DefineTestParameterValue"
+                    cmd.Parameters.Add("@rate", OleDbType.Double).Value = CDbl(txtrate.Text)
+                    cmd.Parameters.Add("@note", OleDbType.VarChar).Value = txtnote.Text
                     conn.Open()
                     cmd.ExecuteNonQuery()
                     conn.Close()
@@ -136,7 +137,7 @@ Public Class NewTest
     ''' grid keeps read-only.
     ''' </summary>
     Private Sub testDetails_CellEndEdit_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles testDetails.CellEndEdit
-        UpdateTest(testDetails.Item(0, e.RowIndex).Value, testDetails.Item(1, e.RowIndex).Value, testDetails.Item(2, e.RowIndex).Value)
+        UpdateTest(testDetails.Item(0, e.RowIndex).Value.ToString, testDetails.Item(1, e.RowIndex).Value.ToString, testDetails.Item(2, e.RowIndex).Value.ToString)
     End Sub
 
     Public Sub UpdateTest(ByVal srno As String, ByVal test As String, ByVal rate As String)

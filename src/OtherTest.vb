@@ -495,7 +495,7 @@ exitloop:
             con.Open()
             da.Fill(ds, "Lab")
             orpt.SetDataSource(ds)
-            orpt.SetDatabaseLogon("Admin", "YOUR_DB_PASSWORD")
+            orpt.SetDatabaseLogon("Admin", My.Settings.DBPassword)
             orpt.VerifyDatabase()
             orpt.Refresh()
             con.Close()
@@ -607,6 +607,16 @@ exitloop:
     End Sub
 
     Private Sub btndone_Click(sender As Object, e As EventArgs) Handles btndone.Click
+        ' A new report has no rows to move yet: it takes the chosen patient, doctor and date, and
+        ' Save inserts it under them.
+        If lblaction.Text = "New" Then
+            lblname.Text = listpatient.SelectedItem
+            lblgender.Text = New Utilities().GetPatientGender(lblname.Text)
+            lbldoc.Text = listdoctors.SelectedItem
+            testdate.Value = testdatetr.Value
+            paneltransfer.Visible = False
+            Exit Sub
+        End If
         UpdateTransfer()
         ' The report is reloaded under the new patient, keeping the same test id and test name, so
         ' the screen shows the moved report.

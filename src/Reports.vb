@@ -65,7 +65,7 @@ Public Class Reports
             ' con is only set by GetReportHead on this path, so that call must stay above this
             ' block or con.Close fails.
             Try
-                rpt.SetDatabaseLogon("Admin", "<db-password>")
+                rpt.SetDatabaseLogon("Admin", My.Settings.DBPassword)
                 rpt.VerifyDatabase()
                 rpt.Refresh()
                 CrystalReportViewer1.ReportSource = rpt
@@ -118,7 +118,7 @@ Public Class Reports
             ' The table name must match the DataSet1 table that the report was designed against.
             da.Fill(ds, "TestHistory")
             rpt.SetDataSource(ds)
-            rpt.SetDatabaseLogon("Admin", "<db-password>")
+            rpt.SetDatabaseLogon("Admin", My.Settings.DBPassword)
             rpt.VerifyDatabase()
             rpt.Refresh()
             CrystalReportViewer1.ReportSource = rpt
@@ -156,7 +156,7 @@ Public Class Reports
             ds.EnforceConstraints = False
             da.Fill(ds, "TestBillHistory")
             rpt.SetDataSource(ds)
-            rpt.SetDatabaseLogon("Admin", "<db-password>")
+            rpt.SetDatabaseLogon("Admin", My.Settings.DBPassword)
             rpt.VerifyDatabase()
             rpt.Refresh()
             CrystalReportViewer1.ReportSource = rpt
@@ -187,7 +187,7 @@ Public Class Reports
             ds.EnforceConstraints = False
             da.Fill(ds, "TestBillHistory")
             rpt.SetDataSource(ds)
-            rpt.SetDatabaseLogon("Admin", "<db-password>")
+            rpt.SetDatabaseLogon("Admin", My.Settings.DBPassword)
             rpt.VerifyDatabase()
             rpt.Refresh()
             CrystalReportViewer1.ReportSource = rpt
@@ -219,7 +219,7 @@ Public Class Reports
             ds.EnforceConstraints = False
             da.Fill(ds, "Patient")
             rpt.SetDataSource(ds)
-            rpt.SetDatabaseLogon("Admin", "<db-password>")
+            rpt.SetDatabaseLogon("Admin", My.Settings.DBPassword)
             rpt.VerifyDatabase()
             rpt.Refresh()
             CrystalReportViewer1.ReportSource = rpt

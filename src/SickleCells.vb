@@ -255,6 +255,16 @@ Public Class SickleCells
     End Sub
 
     Private Sub btndone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndone.Click
+        ' A new report has no rows to move yet: it takes the chosen patient, doctor and date, and
+        ' Save inserts it under them.
+        If lblaction.Text = "New" Then
+            lblname.Text = CStr(listpatient.SelectedItem)
+            lblgender.Text = New Utilities().GetPatientGender(lblname.Text)
+            lbldoc.Text = CStr(listdoctors.SelectedItem)
+            testdate.Value = testdatetr.Value
+            paneltransfer.Visible = False
+            Exit Sub
+        End If
         UpdateTransfer()
         ' Reloads from OtherTests under the chosen patient, so the form shows the values that were
         ' just written.
@@ -369,7 +379,7 @@ Public Class SickleCells
             ' The date goes through a string and back, so it is parsed with the current culture.
             txtobj.Text = U.GetLabNo(CStr(testid), "Sickle Cells Test", CDate(dr("TestDate").ToString))
             rpt.SetDataSource(ds)
-            rpt.SetDatabaseLogon("Admin", "<db-password>")
+            rpt.SetDatabaseLogon("Admin", My.Settings.DBPassword)
             rpt.VerifyDatabase()
             rpt.Refresh()
             rpt.PrintToPrinter(1, False, 0, 0)

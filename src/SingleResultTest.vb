@@ -144,7 +144,7 @@ Partial Public MustInherit Class SingleResultTest
             Dim labno As TextObject = rpt.ReportDefinition.ReportObjects("txtlabno")
             labno.Text = util.GetLabNo(CStr(testid), TestName, CDate(row("TestDate").ToString))
             rpt.SetDataSource(ds)
-            rpt.SetDatabaseLogon("Admin", "<db-password>")
+            rpt.SetDatabaseLogon("Admin", My.Settings.DBPassword)
             rpt.VerifyDatabase()
             rpt.Refresh()
             rpt.PrintToPrinter(1, False, 0, 0)

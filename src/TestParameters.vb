@@ -141,8 +141,9 @@ Public Class TestParameters
     Private Sub testDetails_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles testDetails.CellEndEdit
         Dim srno, param, range As String
         srno = testDetails.Item(0, e.RowIndex).Value
-        param = testDetails.Item(1, e.RowIndex).Value
-        range = testDetails.Item(2, e.RowIndex).Value
+        ' A cleared cell holds DBNull, which ToString turns into a blank.
+        param = testDetails.Item(1, e.RowIndex).Value.ToString
+        range = testDetails.Item(2, e.RowIndex).Value.ToString
         ' A blank cell is not saved, but it stays blank in the grid until the test is reloaded.
         If param = Nothing Or range = Nothing Then
             MsgBox("Please insert Parameter & Range", MsgBoxStyle.Information)

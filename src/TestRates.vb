@@ -34,18 +34,18 @@ Public Class TestRates
     Private Sub testDetails_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles testDetails.CellEndEdit
         Dim rate, tname As String
         ' Only the Rate column is editable, so the test name is always one column to the left.
-        rate = testDetails(e.ColumnIndex, e.RowIndex).Value
+        rate = testDetails(e.ColumnIndex, e.RowIndex).Value.ToString
         tname = testDetails(e.ColumnIndex - 1, e.RowIndex).Value
         UpdateRates(tname, rate)
     End Sub
     Public Sub UpdateRates(ByVal test_name As String, ByVal rate As String)
         Dim cn As OleDb.OleDbConnection = New OleDb.OleDbConnection(uti.DBStr)
         Dim cmd As OleDb.OleDbCommand = New OleDb.OleDbCommand("Update [TestMaster] SET TestRate=@rate where TestName=@name", cn)
-        ' OleDb binds parameters by position, so keep these in the SQL's order. A non-numeric rate
-        ' throws here, outside the Try.
-        cmd.Parameters.Add("@rate", OleDb.OleDbType.Double).Value = CDbl(rate)
-        cmd.Parameters.Add("@name", OleDb.OleDbType.VarChar).Value = test_name
         Try
+            ' OleDb binds parameters by position, so keep these in the SQL's order. A non-numeric
+            ' rate throws here, and the Catch shows it.
+            cmd.Parameters.Add("@rate", OleDb.OleDbType.Double).Value = CDbl(rate)
+            cmd.Parameters.Add("@name", OleDb.OleDbType.VarChar).Value = test_name
             cn.Open()
             cmd.ExecuteNonQuery()
             cn.Close()

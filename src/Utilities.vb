@@ -10,7 +10,7 @@ Public Class Utilities
 #Region "Functions"
     Function DBStr() As String
         Dim constr As String =
-  "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=PathoLab.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>"
+  "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=PathoLab.mdb;Jet OLEDB:Database Password=" & My.Settings.DBPassword
         Return constr
     End Function
     Function GetNextTestId(ByVal table As String) As Long
@@ -290,7 +290,7 @@ Public Class Utilities
         cmd.Parameters.Add("@name", OleDbType.VarChar).Value = testname
         Try
             con.Open()
-            strRate = cmd.ExecuteScalar.ToString
+            strRate = Convert.ToString(cmd.ExecuteScalar)
             con.Close()
         Catch ex As Exception
             con.Close()
@@ -569,13 +569,13 @@ Public Class Utilities
             Dim dt As DataRow
             dt = dst.Tables("TestBillHistory").Rows(0)
             txt = bill.ReportDefinition.ReportObjects("txtgender")
-            txt.Text = GetPatientGender(strPatient)
+            txt.Text = t.GetPatientGender(strPatient)
             txt = bill.ReportDefinition.ReportObjects("txtlabno")
-            txt.Text = GetLabNo(testid, testName, dt("TestDate").ToString)
+            txt.Text = t.GetLabNo(testid, testName, dt("TestDate").ToString)
             txt = bill.ReportDefinition.ReportObjects("txttitle")
             txt.Text = title
             bill.SetDataSource(dst)
-            bill.SetDatabaseLogon("Admin", "<DB_PASSWORD>")
+            bill.SetDatabaseLogon("Admin", My.Settings.DBPassword)
             bill.VerifyDatabase()
             bill.Refresh()
             bill.PrintToPrinter(1, False, 0, 0)
@@ -633,10 +633,12 @@ Public Class Utilities
             labno = CType(cmd.ExecuteScalar, String)
             con.Close()
         Catch ex As System.InvalidCastException
+            con.Close()
             labno = "0"
         Catch ex As Exception
             con.Close()
             MsgBox(ex.ToString)
+            labno = "0"
         End Try
         labno = (CLng(labno) + 1).ToString
         Return labno

@@ -43,13 +43,15 @@ Public Class MainTests
 
                 m.listpatient.SelectedItem = "Ravi Kumar"
                 m.btneditpatient.PerformClick()
+                m.txtname.Text = "Asha Rao"
+                m.btnsave.PerformClick()
                 m.txtname.Text = "Ravi Sharma"
                 m.btnsave.PerformClick()
                 Assert.Equal({"Asha Rao", "Ravi Sharma"}, m.listpatient.Items.Cast(Of String))
 
                 AddPatient(m, "Asha Rao")
                 AddPatient(m, "")
-                Assert.Equal({"Patient Name already exists", "Please insert Patient's Name"}, Messages)
+                Assert.Equal({"Patient Name already exists", "Patient Name already exists", "Please insert Patient's Name"}, Messages)
 
                 m.txtname.Text = "sha"
                 Assert.Equal({"Asha Rao", "Ravi Sharma"}, m.listpatient.Items.Cast(Of String))

@@ -68,8 +68,8 @@ Public Class ScreenTests
     Public Sub MaleriaSavesReopensUpdatesTransfersAndPrints()
         Run(Sub()
                 Dim m As Main = SetUp()
-                Dim seen() As String = TransferFlow(Of Maleria)(m, m.test11, Sub(f) f.txtresult.Text = "Negative", Sub(f) f.txtresult.Text = "P. vivax positive", Function(f) f.txtresult.Text)
-                Assert.Equal({"Negative", "P. vivax positive", "Ravi Kumar/Dr. Shah/" & Date.Today.AddDays(-1).ToString("dd-MMM-yyyy") & "/P. vivax positive"}, seen.Take(3))
+                Dim seen() As String = TransferFlow(Of Maleria)(m, m.test11, Sub(f) f.txtresult.Text = "Negative", Sub(f) f.txtresult.Text = "P. vivax positive", Function(f) f.txtresult.Text & " #" & f.txtlabno.Text)
+                Assert.Equal({"Negative #1", "P. vivax positive #1", "Ravi Kumar/Dr. Shah/" & Date.Today.AddDays(-1).ToString("dd-MMM-yyyy") & "/P. vivax positive #1"}, seen.Take(3))
                 Assert.Contains("Report: Maleria_RPT.rpt", seen(3))
                 Assert.Contains("| P. vivax positive | Dr. Shah | Ravi Kumar | Female | B +", seen(3))
                 Assert.Contains("Maleria Antigen | 1 |", seen(4))
@@ -108,6 +108,15 @@ Public Class ScreenTests
                 Assert.Contains("| 31 | Dr. Shah | Ravi Kumar", seen(3))
                 Assert.Contains("Biochemical Test | 1 |", seen(4))
                 Assert.Equal(6, seen.Length)
+                ' A new report whose transfer panel was opened and cancelled is still saved.
+                WhenShown(Of Biochemical)(Sub(f)
+                                              f.btntransfer.PerformClick()
+                                              f.Button2.PerformClick()
+                                              f.btnsave.PerformClick()
+                                          End Sub)
+                MainTests.OpenNew(m, "Asha Rao", m.test21)
+                m.btnrefresh.PerformClick()
+                Assert.StartsWith("2|Biochemical Test|", m.listhistory.Items.Cast(Of String).Single())
             End Sub)
     End Sub
     ''' <summary>Defines a test with two parameters through Define Test Parameters and New Test.</summary>
@@ -228,6 +237,20 @@ Public Class ScreenTests
                 Assert.Contains("txttitle: Pus Culture & Sensitivity", printed(1))
                 Assert.Contains("Parameter Result: " & result, printed(1))
                 Assert.Contains("txttitle: Pus Culture & Sensitivity", printed(2))
+                ' A new report moved to another patient before its first save is saved under that patient.
+                WhenShown(Of CustomizedTest)(Sub(f)
+                                                 f.txttitle.Text = "Urine Culture"
+                                                 f.btntransfer.PerformClick()
+                                                 f.listpatient.SelectedItem = "Asha Rao"
+                                                 f.listdoctors.SelectedItem = "Dr. Shah"
+                                                 f.btndone.PerformClick()
+                                                 f.btnsave.PerformClick()
+                                             End Sub)
+                m.btncustom.PerformClick()
+                Press(m.listdoctors, Keys.Enter)
+                m.listpatient.SelectedItem = "Asha Rao"
+                Assert.StartsWith("2|Customized Test|", m.listhistory.Items.Cast(Of String).Single())
+                Assert.Equal("Urine Culture", New Utilities().GetTitle("2"))
             End Sub)
     End Sub
     <Fact>
@@ -245,6 +268,11 @@ Public Class ScreenTests
                                                                            n.txttestname.Text = "Widal"
                                                                            n.txtnote.Text = "Tube method"
                                                                            n.btnadd.PerformClick()
+                                                                           n.txttestname.Text = "Widal"
+                                                                           n.btnadd.PerformClick()
+                                                                           n.txttestname.Text = "Widal Tube"
+                                                                           n.txtrate.Text = "ninety"
+                                                                           n.btnadd.PerformClick()
                                                                            n.testDetails(1, 0).Value = "Widal Slide"
                                                                            n.testDetails(2, 0).Value = "175"
                                                                            Raise(n.testDetails, "OnCellEndEdit", New DataGridViewCellEventArgs(2, 0))
@@ -261,6 +289,9 @@ Public Class ScreenTests
                                                      f.txtrange.Text = "< 1:80"
                                                      f.btnadd.PerformClick()
                                                  Next
+                                                 ' A cleared cell holds DBNull on .NET.
+                                                 f.testDetails(2, 0).Value = DBNull.Value
+                                                 Raise(f.testDetails, "OnCellEndEdit", New DataGridViewCellEventArgs(2, 0))
                                                  f.testDetails(2, 0).Value = "< 1:40"
                                                  Raise(f.testDetails, "OnCellEndEdit", New DataGridViewCellEventArgs(2, 0))
                                                  Dim row As DataGridViewRow = f.testDetails.Rows(1)
@@ -274,7 +305,10 @@ Public Class ScreenTests
                                              End Sub)
                 Click(m.Label4)
                 Assert.Equal("Tube method/1/S. Typhi O < 1:40", note)
-                Assert.Equal({"Please enter Test Name & Rate", "Test Name already exists!!", "Do you really want to remove this Parameter?"}, Messages)
+                Assert.Equal(6, Messages.Count)
+                Assert.Equal({"Please enter Test Name & Rate", "Test Name already exists!!", "Test Name already exists!!"}, Messages.Take(3))
+                Assert.StartsWith("System.InvalidCastException", Messages(3))
+                Assert.Equal({"Please insert Parameter & Range", "Do you really want to remove this Parameter?"}, Messages.Skip(4))
                 Assert.True(u.IsDefinedTest("Widal Slide"))
                 Assert.Equal("175", New OtherTest().GetTestRate("Widal Slide"))
                 Assert.Equal("Slide method", New OtherTest().GetNote("Widal Slide"))
@@ -303,6 +337,8 @@ Public Class ScreenTests
                 WhenShown(Of TestRates)(Sub(f)
                                             listed = f.testDetails.Rows.Cast(Of DataGridViewRow).Count(Function(r) r.Cells(1).Value IsNot Nothing)
                                             Dim row As DataGridViewRow = f.testDetails.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(1).Value = "Dengue Test")
+                                            row.Cells(2).Value = "three fifty"
+                                            Raise(f.testDetails, "OnCellEndEdit", New DataGridViewCellEventArgs(2, row.Index))
                                             row.Cells(2).Value = "350"
                                             Raise(f.testDetails, "OnCellEndEdit", New DataGridViewCellEventArgs(2, row.Index))
                                             f.btnclose.PerformClick()
@@ -316,6 +352,7 @@ Public Class ScreenTests
                                      End Sub)
                 MainTests.OpenNew(m, "Asha Rao", m.test27)
                 Assert.Equal("350", rate)
+                Assert.StartsWith("System.InvalidCastException", Messages.Single())
             End Sub)
     End Sub
 

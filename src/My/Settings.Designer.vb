@@ -48,6 +48,14 @@ Namespace My
                 Return CType(Me("PathoLabConnectionString"), String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property DBPassword() As String
+            Get
+                Return CType(Me("DBPassword"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
