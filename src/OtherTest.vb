@@ -191,9 +191,9 @@ Public Class OtherTest
 
         For Each row As DataGridViewRow In gv.Rows
 
-            ' In VB, Nothing compares equal to "", so empty result cells are skipped without a
-            ' query.
-            If row.Cells(2).Value <> "" Then
+            ' Convert.ToString turns Nothing and a cleared cell's DBNull into "", so empty result
+            ' cells are skipped without a query.
+            If Convert.ToString(row.Cells(2).Value) <> "" Then
                 cmd = New OleDbCommand("Select Meaning from [Shortcuts] Where Shortcut=@short", con)
                 cmd.Parameters.Add("@short", OleDbType.VarChar).Value = row.Cells(2).Value
                 Try
@@ -235,7 +235,7 @@ Public Class OtherTest
             If row.Cells(1).Value <> "" Then
                 param = row.Cells(1).Value
             End If
-            If row.Cells(2).Value <> "" Then
+            If Convert.ToString(row.Cells(2).Value) <> "" Then
                 result = row.Cells(2).Value
             End If
             If row.Cells(3).Value <> "" Then
@@ -278,7 +278,7 @@ exitloop:
             con = New OleDbConnection(u.DBStr)
             cmd = New OleDbCommand(updatequery, con)
             Dim result As String = String.Empty
-            If row.Cells(2).Value <> "" Then
+            If Convert.ToString(row.Cells(2).Value) <> "" Then
                 result = row.Cells(2).Value
             End If
 

@@ -308,7 +308,7 @@ Public Class Utilities
         cmd.Parameters.Add("@pname", OleDbType.VarChar).Value = patient
         Try
             con.Open()
-            strRate = cmd.ExecuteScalar.ToString
+            strRate = Convert.ToString(cmd.ExecuteScalar)
             con.Close()
         Catch ex As Exception
             con.Close()

@@ -159,7 +159,8 @@ Public Class ScreenTests
                                             f.cbtest.SelectedItem = "Widal"
                                             grid = f.testDetails(1, 0).Value & "/" & f.testDetails(1, 1).Value & "/" & f.txtrate.Text
                                             f.testDetails(2, 0).Value = "r1"
-                                            f.testDetails(2, 1).Value = "1:40"
+                                            ' A cleared cell holds DBNull on .NET.
+                                            f.testDetails(2, 1).Value = DBNull.Value
                                             f.btnsave.PerformClick()
                                         End Sub)
                 m.listpatient.SelectedItem = "Asha Rao"
@@ -173,7 +174,7 @@ Public Class ScreenTests
                                             f.testDetails(2, 1).Value = "1:80"
                                             f.btnsave.PerformClick()
                                         End Sub)
-                Assert.Equal("1:160 (reactive)/1:40", grid)
+                Assert.Equal("1:160 (reactive)/", grid)
                 Reopen(Of OtherTest)(m, Sub(f)
                                             f.btntransfer.PerformClick()
                                             f.listpatient.SelectedItem = "Ravi Kumar"
