@@ -1,4 +1,0 @@
-Partial Class ASR
-    Inherits System.Windows.Forms.Form
-
-End Class
