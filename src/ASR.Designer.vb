@@ -152,7 +152,7 @@ Partial Class ASR
     Friend WithEvents lblaction As System.Windows.Forms.Label
     Friend WithEvents Label68 As System.Windows.Forms.Label
     Friend WithEvents paneltransfer As System.Windows.Forms.Panel
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btncancel As System.Windows.Forms.Button
     Friend WithEvents btndone As System.Windows.Forms.Button
     Friend WithEvents listdoctors As System.Windows.Forms.ListBox
     Friend WithEvents listpatient As System.Windows.Forms.ListBox

@@ -142,7 +142,7 @@ Partial Class ASR
         Me.btnsave = New System.Windows.Forms.Button()
         Me.lblaction = New System.Windows.Forms.Label()
         Me.paneltransfer = New System.Windows.Forms.Panel()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btncancel = New System.Windows.Forms.Button()
         Me.btndone = New System.Windows.Forms.Button()
         Me.listdoctors = New System.Windows.Forms.ListBox()
         Me.listpatient = New System.Windows.Forms.ListBox()
@@ -1664,7 +1664,7 @@ Partial Class ASR
         '
         Me.paneltransfer.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.paneltransfer.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.paneltransfer.Controls.Add(Me.Button1)
+        Me.paneltransfer.Controls.Add(Me.btncancel)
         Me.paneltransfer.Controls.Add(Me.btndone)
         Me.paneltransfer.Controls.Add(Me.listdoctors)
         Me.paneltransfer.Controls.Add(Me.listpatient)
@@ -1680,15 +1680,15 @@ Partial Class ASR
         Me.paneltransfer.TabIndex = 204
         Me.paneltransfer.Visible = False
         '
-        'Button1
+        'btncancel
         '
-        Me.Button1.Location = New System.Drawing.Point(188, 229)
-        Me.Button1.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 34)
-        Me.Button1.TabIndex = 11
-        Me.Button1.Text = "Cancel"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btncancel.Location = New System.Drawing.Point(188, 229)
+        Me.btncancel.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.btncancel.Name = "btncancel"
+        Me.btncancel.Size = New System.Drawing.Size(75, 34)
+        Me.btncancel.TabIndex = 11
+        Me.btncancel.Text = "Cancel"
+        Me.btncancel.UseVisualStyleBackColor = True
         '
         'btndone
         '

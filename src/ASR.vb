@@ -152,7 +152,7 @@ Partial Public Class ASR
         testdatetr.Text = testdate.Text
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btncancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btncancel.Click
         paneltransfer.Visible = False
     End Sub
 

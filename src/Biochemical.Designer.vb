@@ -88,7 +88,7 @@ Partial Class Biochemical
         Me.lblaction = New System.Windows.Forms.Label()
         Me.btnsaveprint = New System.Windows.Forms.Button()
         Me.paneltransfer = New System.Windows.Forms.Panel()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.btncancel = New System.Windows.Forms.Button()
         Me.btndone = New System.Windows.Forms.Button()
         Me.listdoctors = New System.Windows.Forms.ListBox()
         Me.listpatient = New System.Windows.Forms.ListBox()
@@ -742,7 +742,7 @@ Partial Class Biochemical
         '
         Me.paneltransfer.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.paneltransfer.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.paneltransfer.Controls.Add(Me.Button2)
+        Me.paneltransfer.Controls.Add(Me.btncancel)
         Me.paneltransfer.Controls.Add(Me.btndone)
         Me.paneltransfer.Controls.Add(Me.listdoctors)
         Me.paneltransfer.Controls.Add(Me.listpatient)
@@ -757,14 +757,14 @@ Partial Class Biochemical
         Me.paneltransfer.TabIndex = 140
         Me.paneltransfer.Visible = False
         '
-        'Button2
+        'btncancel
         '
-        Me.Button2.Location = New System.Drawing.Point(188, 264)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(75, 35)
-        Me.Button2.TabIndex = 35
-        Me.Button2.Text = "Cancel"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.btncancel.Location = New System.Drawing.Point(188, 264)
+        Me.btncancel.Name = "btncancel"
+        Me.btncancel.Size = New System.Drawing.Size(75, 35)
+        Me.btncancel.TabIndex = 35
+        Me.btncancel.Text = "Cancel"
+        Me.btncancel.UseVisualStyleBackColor = True
         '
         'btndone
         '
@@ -1068,7 +1068,7 @@ Partial Class Biochemical
     Friend WithEvents txtcalcium As System.Windows.Forms.TextBox
     Friend WithEvents txtphosphorous As System.Windows.Forms.TextBox
     Friend WithEvents paneltransfer As System.Windows.Forms.Panel
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents btncancel As System.Windows.Forms.Button
     Friend WithEvents btndone As System.Windows.Forms.Button
     Friend WithEvents listdoctors As System.Windows.Forms.ListBox
     Friend WithEvents listpatient As System.Windows.Forms.ListBox

@@ -24,7 +24,7 @@ Partial Class CustomizedTest
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(CustomizedTest))
         Me.Label47 = New System.Windows.Forms.Label()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.btncancel = New System.Windows.Forms.Button()
         Me.paneltransfer = New System.Windows.Forms.Panel()
         Me.btndone = New System.Windows.Forms.Button()
         Me.listdoctors = New System.Windows.Forms.ListBox()
@@ -75,20 +75,20 @@ Partial Class CustomizedTest
         Me.Label47.TabIndex = 245
         Me.Label47.Text = "Test Id"
         '
-        'Button2
+        'btncancel
         '
-        Me.Button2.Location = New System.Drawing.Point(185, 293)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(75, 35)
-        Me.Button2.TabIndex = 13
-        Me.Button2.Text = "Cancel"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.btncancel.Location = New System.Drawing.Point(185, 293)
+        Me.btncancel.Name = "btncancel"
+        Me.btncancel.Size = New System.Drawing.Size(75, 35)
+        Me.btncancel.TabIndex = 13
+        Me.btncancel.Text = "Cancel"
+        Me.btncancel.UseVisualStyleBackColor = True
         '
         'paneltransfer
         '
         Me.paneltransfer.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.paneltransfer.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.paneltransfer.Controls.Add(Me.Button2)
+        Me.paneltransfer.Controls.Add(Me.btncancel)
         Me.paneltransfer.Controls.Add(Me.btndone)
         Me.paneltransfer.Controls.Add(Me.listdoctors)
         Me.paneltransfer.Controls.Add(Me.listpatient)
@@ -494,7 +494,7 @@ Partial Class CustomizedTest
 
     End Sub
     Friend WithEvents Label47 As System.Windows.Forms.Label
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents btncancel As System.Windows.Forms.Button
     Friend WithEvents paneltransfer As System.Windows.Forms.Panel
     Friend WithEvents btndone As System.Windows.Forms.Button
     Friend WithEvents listdoctors As System.Windows.Forms.ListBox

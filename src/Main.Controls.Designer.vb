@@ -26,11 +26,11 @@ Partial Class Main
     Friend WithEvents btnremovereport As System.Windows.Forms.Button
     Friend WithEvents Label21 As System.Windows.Forms.Label
     Friend WithEvents cbbloodgroup As System.Windows.Forms.ComboBox
-    Friend WithEvents Label19 As System.Windows.Forms.Label
-    Friend WithEvents Label18 As System.Windows.Forms.Label
-    Friend WithEvents Label17 As System.Windows.Forms.Label
-    Friend WithEvents Label23 As System.Windows.Forms.Label
-    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents lblreports As System.Windows.Forms.Label
+    Friend WithEvents lbllab As System.Windows.Forms.Label
+    Friend WithEvents lbldoctors As System.Windows.Forms.Label
+    Friend WithEvents lblprintconfigure As System.Windows.Forms.Label
+    Friend WithEvents lblshortcuts As System.Windows.Forms.Label
     Friend WithEvents listdoctors As System.Windows.Forms.ListBox
     Friend WithEvents test18 As System.Windows.Forms.Label
     Friend WithEvents test17 As System.Windows.Forms.Label

@@ -73,15 +73,15 @@ Partial Class Main
         Me.piclogo = New System.Windows.Forms.PictureBox()
         Me.Label30 = New System.Windows.Forms.Label()
         Me.TableLayoutPanel2 = New System.Windows.Forms.TableLayoutPanel()
-        Me.Label23 = New System.Windows.Forms.Label()
-        Me.Label19 = New System.Windows.Forms.Label()
-        Me.Label20 = New System.Windows.Forms.Label()
-        Me.Label18 = New System.Windows.Forms.Label()
-        Me.Label17 = New System.Windows.Forms.Label()
-        Me.Label2 = New System.Windows.Forms.Label()
-        Me.Label1 = New System.Windows.Forms.Label()
-        Me.Label5 = New System.Windows.Forms.Label()
-        Me.Label4 = New System.Windows.Forms.Label()
+        Me.lblprintconfigure = New System.Windows.Forms.Label()
+        Me.lblreports = New System.Windows.Forms.Label()
+        Me.lblshortcuts = New System.Windows.Forms.Label()
+        Me.lbllab = New System.Windows.Forms.Label()
+        Me.lbldoctors = New System.Windows.Forms.Label()
+        Me.lblbackup = New System.Windows.Forms.Label()
+        Me.lblanalyser = New System.Windows.Forms.Label()
+        Me.lbltestrates = New System.Windows.Forms.Label()
+        Me.lbltestparameters = New System.Windows.Forms.Label()
         Me.listdoctors = New System.Windows.Forms.ListBox()
         Me.ToolTip = New System.Windows.Forms.ToolTip(Me.components)
         Me.TableLayoutPanel1.SuspendLayout()
@@ -1022,15 +1022,15 @@ Partial Class Main
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 170.0!))
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 120.0!))
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 217.0!))
-        Me.TableLayoutPanel2.Controls.Add(Me.Label23, 0, 0)
-        Me.TableLayoutPanel2.Controls.Add(Me.Label19, 0, 0)
-        Me.TableLayoutPanel2.Controls.Add(Me.Label20, 0, 0)
-        Me.TableLayoutPanel2.Controls.Add(Me.Label18, 0, 0)
-        Me.TableLayoutPanel2.Controls.Add(Me.Label17, 0, 0)
-        Me.TableLayoutPanel2.Controls.Add(Me.Label2, 6, 0)
-        Me.TableLayoutPanel2.Controls.Add(Me.Label1, 5, 0)
-        Me.TableLayoutPanel2.Controls.Add(Me.Label5, 7, 0)
-        Me.TableLayoutPanel2.Controls.Add(Me.Label4, 8, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.lblprintconfigure, 0, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.lblreports, 0, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.lblshortcuts, 0, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.lbllab, 0, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.lbldoctors, 0, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.lblbackup, 6, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.lblanalyser, 5, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.lbltestrates, 7, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.lbltestparameters, 8, 0)
         Me.TableLayoutPanel2.Location = New System.Drawing.Point(3, 2)
         Me.TableLayoutPanel2.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
         Me.TableLayoutPanel2.Name = "TableLayoutPanel2"
@@ -1039,140 +1039,140 @@ Partial Class Main
         Me.TableLayoutPanel2.Size = New System.Drawing.Size(1255, 37)
         Me.TableLayoutPanel2.TabIndex = 5
         '
-        'Label23
+        'lblprintconfigure
         '
-        Me.Label23.AutoSize = True
-        Me.Label23.BackColor = System.Drawing.Color.LightGoldenrodYellow
-        Me.Label23.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label23.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Label23.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.Label23.Font = New System.Drawing.Font("Calibri", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label23.Location = New System.Drawing.Point(345, 3)
-        Me.Label23.Name = "Label23"
-        Me.Label23.Size = New System.Drawing.Size(174, 31)
-        Me.Label23.TabIndex = 17
-        Me.Label23.Text = "Print Configuration"
-        Me.Label23.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lblprintconfigure.AutoSize = True
+        Me.lblprintconfigure.BackColor = System.Drawing.Color.LightGoldenrodYellow
+        Me.lblprintconfigure.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblprintconfigure.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.lblprintconfigure.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lblprintconfigure.Font = New System.Drawing.Font("Calibri", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblprintconfigure.Location = New System.Drawing.Point(345, 3)
+        Me.lblprintconfigure.Name = "lblprintconfigure"
+        Me.lblprintconfigure.Size = New System.Drawing.Size(174, 31)
+        Me.lblprintconfigure.TabIndex = 17
+        Me.lblprintconfigure.Text = "Print Configuration"
+        Me.lblprintconfigure.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Label19
+        'lblreports
         '
-        Me.Label19.AutoSize = True
-        Me.Label19.BackColor = System.Drawing.Color.LightGoldenrodYellow
-        Me.Label19.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label19.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Label19.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.Label19.Font = New System.Drawing.Font("Calibri", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label19.Location = New System.Drawing.Point(528, 3)
-        Me.Label19.Name = "Label19"
-        Me.Label19.Size = New System.Drawing.Size(104, 31)
-        Me.Label19.TabIndex = 16
-        Me.Label19.Text = "Reports"
-        Me.Label19.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lblreports.AutoSize = True
+        Me.lblreports.BackColor = System.Drawing.Color.LightGoldenrodYellow
+        Me.lblreports.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblreports.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.lblreports.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lblreports.Font = New System.Drawing.Font("Calibri", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblreports.Location = New System.Drawing.Point(528, 3)
+        Me.lblreports.Name = "lblreports"
+        Me.lblreports.Size = New System.Drawing.Size(104, 31)
+        Me.lblreports.TabIndex = 16
+        Me.lblreports.Text = "Reports"
+        Me.lblreports.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Label20
+        'lblshortcuts
         '
-        Me.Label20.AutoSize = True
-        Me.Label20.BackColor = System.Drawing.Color.LightGoldenrodYellow
-        Me.Label20.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label20.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Label20.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.Label20.Font = New System.Drawing.Font("Calibri", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label20.Location = New System.Drawing.Point(222, 3)
-        Me.Label20.Name = "Label20"
-        Me.Label20.Size = New System.Drawing.Size(114, 31)
-        Me.Label20.TabIndex = 15
-        Me.Label20.Text = "Shortcuts"
-        Me.Label20.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lblshortcuts.AutoSize = True
+        Me.lblshortcuts.BackColor = System.Drawing.Color.LightGoldenrodYellow
+        Me.lblshortcuts.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblshortcuts.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.lblshortcuts.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lblshortcuts.Font = New System.Drawing.Font("Calibri", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblshortcuts.Location = New System.Drawing.Point(222, 3)
+        Me.lblshortcuts.Name = "lblshortcuts"
+        Me.lblshortcuts.Size = New System.Drawing.Size(114, 31)
+        Me.lblshortcuts.TabIndex = 15
+        Me.lblshortcuts.Text = "Shortcuts"
+        Me.lblshortcuts.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Label18
+        'lbllab
         '
-        Me.Label18.AutoSize = True
-        Me.Label18.BackColor = System.Drawing.Color.LightGoldenrodYellow
-        Me.Label18.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label18.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Label18.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.Label18.Font = New System.Drawing.Font("Calibri", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label18.Location = New System.Drawing.Point(6, 3)
-        Me.Label18.Name = "Label18"
-        Me.Label18.Size = New System.Drawing.Size(84, 31)
-        Me.Label18.TabIndex = 14
-        Me.Label18.Text = "Lab"
-        Me.Label18.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbllab.AutoSize = True
+        Me.lbllab.BackColor = System.Drawing.Color.LightGoldenrodYellow
+        Me.lbllab.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lbllab.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.lbllab.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lbllab.Font = New System.Drawing.Font("Calibri", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbllab.Location = New System.Drawing.Point(6, 3)
+        Me.lbllab.Name = "lbllab"
+        Me.lbllab.Size = New System.Drawing.Size(84, 31)
+        Me.lbllab.TabIndex = 14
+        Me.lbllab.Text = "Lab"
+        Me.lbllab.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Label17
+        'lbldoctors
         '
-        Me.Label17.AutoSize = True
-        Me.Label17.BackColor = System.Drawing.Color.LightGoldenrodYellow
-        Me.Label17.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label17.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Label17.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.Label17.Font = New System.Drawing.Font("Calibri", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label17.Location = New System.Drawing.Point(99, 3)
-        Me.Label17.Name = "Label17"
-        Me.Label17.Size = New System.Drawing.Size(114, 31)
-        Me.Label17.TabIndex = 12
-        Me.Label17.Text = "Ref. Doctors"
-        Me.Label17.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbldoctors.AutoSize = True
+        Me.lbldoctors.BackColor = System.Drawing.Color.LightGoldenrodYellow
+        Me.lbldoctors.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lbldoctors.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.lbldoctors.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lbldoctors.Font = New System.Drawing.Font("Calibri", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbldoctors.Location = New System.Drawing.Point(99, 3)
+        Me.lbldoctors.Name = "lbldoctors"
+        Me.lbldoctors.Size = New System.Drawing.Size(114, 31)
+        Me.lbldoctors.TabIndex = 12
+        Me.lbldoctors.Text = "Ref. Doctors"
+        Me.lbldoctors.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Label2
+        'lblbackup
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.BackColor = System.Drawing.Color.LightGoldenrodYellow
-        Me.Label2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label2.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Label2.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.Label2.Font = New System.Drawing.Font("Calibri", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label2.Location = New System.Drawing.Point(754, 3)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(164, 31)
-        Me.Label2.TabIndex = 19
-        Me.Label2.Text = "Backup && Restore"
-        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lblbackup.AutoSize = True
+        Me.lblbackup.BackColor = System.Drawing.Color.LightGoldenrodYellow
+        Me.lblbackup.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblbackup.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.lblbackup.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lblbackup.Font = New System.Drawing.Font("Calibri", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblbackup.Location = New System.Drawing.Point(754, 3)
+        Me.lblbackup.Name = "lblbackup"
+        Me.lblbackup.Size = New System.Drawing.Size(164, 31)
+        Me.lblbackup.TabIndex = 19
+        Me.lblbackup.Text = "Backup && Restore"
+        Me.lblbackup.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Label1
+        'lblanalyser
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.BackColor = System.Drawing.Color.LightGoldenrodYellow
-        Me.Label1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label1.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Label1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.Label1.Font = New System.Drawing.Font("Calibri", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label1.Location = New System.Drawing.Point(641, 3)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(104, 31)
-        Me.Label1.TabIndex = 20
-        Me.Label1.Text = "Analyser"
-        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lblanalyser.AutoSize = True
+        Me.lblanalyser.BackColor = System.Drawing.Color.LightGoldenrodYellow
+        Me.lblanalyser.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblanalyser.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.lblanalyser.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lblanalyser.Font = New System.Drawing.Font("Calibri", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblanalyser.Location = New System.Drawing.Point(641, 3)
+        Me.lblanalyser.Name = "lblanalyser"
+        Me.lblanalyser.Size = New System.Drawing.Size(104, 31)
+        Me.lblanalyser.TabIndex = 20
+        Me.lblanalyser.Text = "Analyser"
+        Me.lblanalyser.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Label5
+        'lbltestrates
         '
-        Me.Label5.AutoSize = True
-        Me.Label5.BackColor = System.Drawing.Color.LightGoldenrodYellow
-        Me.Label5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label5.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Label5.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.Label5.Font = New System.Drawing.Font("Calibri", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label5.Location = New System.Drawing.Point(927, 3)
-        Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(114, 31)
-        Me.Label5.TabIndex = 21
-        Me.Label5.Text = "Test Rates"
-        Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbltestrates.AutoSize = True
+        Me.lbltestrates.BackColor = System.Drawing.Color.LightGoldenrodYellow
+        Me.lbltestrates.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lbltestrates.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.lbltestrates.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lbltestrates.Font = New System.Drawing.Font("Calibri", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbltestrates.Location = New System.Drawing.Point(927, 3)
+        Me.lbltestrates.Name = "lbltestrates"
+        Me.lbltestrates.Size = New System.Drawing.Size(114, 31)
+        Me.lbltestrates.TabIndex = 21
+        Me.lbltestrates.Text = "Test Rates"
+        Me.lbltestrates.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Label4
+        'lbltestparameters
         '
-        Me.Label4.AutoSize = True
-        Me.Label4.BackColor = System.Drawing.Color.LightGoldenrodYellow
-        Me.Label4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label4.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Label4.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.Label4.Font = New System.Drawing.Font("Calibri", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label4.Location = New System.Drawing.Point(1050, 3)
-        Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(211, 31)
-        Me.Label4.TabIndex = 22
-        Me.Label4.Text = "Define Test Parameters"
-        Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lbltestparameters.AutoSize = True
+        Me.lbltestparameters.BackColor = System.Drawing.Color.LightGoldenrodYellow
+        Me.lbltestparameters.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lbltestparameters.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.lbltestparameters.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lbltestparameters.Font = New System.Drawing.Font("Calibri", 7.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbltestparameters.Location = New System.Drawing.Point(1050, 3)
+        Me.lbltestparameters.Name = "lbltestparameters"
+        Me.lbltestparameters.Size = New System.Drawing.Size(211, 31)
+        Me.lbltestparameters.TabIndex = 22
+        Me.lbltestparameters.Text = "Define Test Parameters"
+        Me.lbltestparameters.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'listdoctors
         '

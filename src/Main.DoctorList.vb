@@ -31,22 +31,22 @@ Partial Public Class Main
 
     Private Shared test As String = String.Empty
 
-    Private Sub Label18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label18.Click
+    Private Sub lbllab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbllab.Click
         Dim l As New Lab
         l.ShowDialog()
     End Sub
 
-    Private Sub Label17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label17.Click
+    Private Sub lbldoctors_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbldoctors.Click
         Dim d As New Doctor
         d.ShowDialog()
     End Sub
 
-    Private Sub Label20_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label20.Click
+    Private Sub lblshortcuts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblshortcuts.Click
         Dim s As New Shortcuts
         s.ShowDialog()
     End Sub
 
-    Private Sub Label23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label23.Click
+    Private Sub lblprintconfigure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblprintconfigure.Click
         Dim p As New PrintConfigure
         p.ShowDialog()
     End Sub

@@ -119,28 +119,28 @@ Partial Public Class Main
         listdoctors.Visible = False
     End Sub
 
-    Private Sub Label19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label19.Click
+    Private Sub lblreports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblreports.Click
         Dim r As New Reports
         r.ShowDialog()
     End Sub
 
-    Private Sub Label5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label5.Click
+    Private Sub lbltestrates_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbltestrates.Click
         Dim r As New TestRates
         r.ShowDialog()
     End Sub
 
-    Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label4.Click
+    Private Sub lbltestparameters_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbltestparameters.Click
         Dim p As New TestParameters
         p.ShowDialog()
     End Sub
 
-    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label1.Click
+    Private Sub lblanalyser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblanalyser.Click
         Dim a As New Analyser
         a.ShowDialog()
     End Sub
 
     ''' <summary>Copies the database file to a file the user picks, or restores it from one.</summary>
-    Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label2.Click
+    Private Sub lblbackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblbackup.Click
         Dim u As New Utilities
         Dim db As String = Regex.Match(u.DBStr, "Data Source=([^;]*)").Groups(1).Value
         Select Case MessageBox.Show("Yes backs up the database, No restores it from a backup.", "Backup & Restore", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)

@@ -7,8 +7,8 @@ Partial Public Class Main
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lblbackup As System.Windows.Forms.Label
+    Friend WithEvents lblanalyser As System.Windows.Forms.Label
     Friend WithEvents test27 As System.Windows.Forms.Label
     Friend WithEvents test26 As System.Windows.Forms.Label
     Friend WithEvents test25 As System.Windows.Forms.Label
@@ -17,9 +17,9 @@ Partial Public Class Main
     Friend WithEvents test28 As System.Windows.Forms.Label
     Friend WithEvents lblhalfpage As System.Windows.Forms.Label
     Friend WithEvents lblfullpage As System.Windows.Forms.Label
-    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents lbltestrates As System.Windows.Forms.Label
     Friend WithEvents btnprintbill As System.Windows.Forms.Button
-    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lbltestparameters As System.Windows.Forms.Label
     Friend WithEvents btnothertest As System.Windows.Forms.Button
     Friend WithEvents btncustom As System.Windows.Forms.Button
     Friend WithEvents listpatient As System.Windows.Forms.ListBox

@@ -42,7 +42,7 @@ Partial Class Maleria
         Me.btnclose = New System.Windows.Forms.Button()
         Me.btnsave = New System.Windows.Forms.Button()
         Me.paneltransfer = New System.Windows.Forms.Panel()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.btncancel = New System.Windows.Forms.Button()
         Me.btndone = New System.Windows.Forms.Button()
         Me.listdoctors = New System.Windows.Forms.ListBox()
         Me.listpatient = New System.Windows.Forms.ListBox()
@@ -255,7 +255,7 @@ Partial Class Maleria
         '
         Me.paneltransfer.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.paneltransfer.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.paneltransfer.Controls.Add(Me.Button2)
+        Me.paneltransfer.Controls.Add(Me.btncancel)
         Me.paneltransfer.Controls.Add(Me.btndone)
         Me.paneltransfer.Controls.Add(Me.listdoctors)
         Me.paneltransfer.Controls.Add(Me.listpatient)
@@ -270,14 +270,14 @@ Partial Class Maleria
         Me.paneltransfer.TabIndex = 184
         Me.paneltransfer.Visible = False
         '
-        'Button2
+        'btncancel
         '
-        Me.Button2.Location = New System.Drawing.Point(188, 229)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(75, 35)
-        Me.Button2.TabIndex = 11
-        Me.Button2.Text = "Cancel"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.btncancel.Location = New System.Drawing.Point(188, 229)
+        Me.btncancel.Name = "btncancel"
+        Me.btncancel.Size = New System.Drawing.Size(75, 35)
+        Me.btncancel.TabIndex = 11
+        Me.btncancel.Text = "Cancel"
+        Me.btncancel.UseVisualStyleBackColor = True
         '
         'btndone
         '
@@ -492,7 +492,7 @@ Partial Class Maleria
     Friend WithEvents btnclose As System.Windows.Forms.Button
     Friend WithEvents btnsave As System.Windows.Forms.Button
     Friend WithEvents paneltransfer As System.Windows.Forms.Panel
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents btncancel As System.Windows.Forms.Button
     Friend WithEvents btndone As System.Windows.Forms.Button
     Friend WithEvents listdoctors As System.Windows.Forms.ListBox
     Friend WithEvents listpatient As System.Windows.Forms.ListBox

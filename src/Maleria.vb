@@ -255,7 +255,7 @@ Public Class Maleria
         Me.testdatetr.Text = Me.testdate.Text
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub btncancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btncancel.Click
         Me.paneltransfer.Visible = False
     End Sub
 

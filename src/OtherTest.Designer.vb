@@ -52,7 +52,7 @@ Partial Class OtherTest
         Me.cbtest = New System.Windows.Forms.ComboBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.paneltransfer = New System.Windows.Forms.Panel()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.btncancel = New System.Windows.Forms.Button()
         Me.btndone = New System.Windows.Forms.Button()
         Me.listdoctors = New System.Windows.Forms.ListBox()
         Me.listpatient = New System.Windows.Forms.ListBox()
@@ -334,7 +334,7 @@ Partial Class OtherTest
         '
         Me.paneltransfer.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.paneltransfer.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.paneltransfer.Controls.Add(Me.Button2)
+        Me.paneltransfer.Controls.Add(Me.btncancel)
         Me.paneltransfer.Controls.Add(Me.btndone)
         Me.paneltransfer.Controls.Add(Me.listdoctors)
         Me.paneltransfer.Controls.Add(Me.listpatient)
@@ -349,14 +349,14 @@ Partial Class OtherTest
         Me.paneltransfer.TabIndex = 253
         Me.paneltransfer.Visible = False
         '
-        'Button2
+        'btncancel
         '
-        Me.Button2.Location = New System.Drawing.Point(189, 271)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(75, 35)
-        Me.Button2.TabIndex = 11
-        Me.Button2.Text = "Cancel"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.btncancel.Location = New System.Drawing.Point(189, 271)
+        Me.btncancel.Name = "btncancel"
+        Me.btncancel.Size = New System.Drawing.Size(75, 35)
+        Me.btncancel.TabIndex = 11
+        Me.btncancel.Text = "Cancel"
+        Me.btncancel.UseVisualStyleBackColor = True
         '
         'btndone
         '
@@ -523,7 +523,7 @@ Partial Class OtherTest
     Friend WithEvents cbtest As System.Windows.Forms.ComboBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents paneltransfer As System.Windows.Forms.Panel
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents btncancel As System.Windows.Forms.Button
     Friend WithEvents btndone As System.Windows.Forms.Button
     Friend WithEvents listdoctors As System.Windows.Forms.ListBox
     Friend WithEvents listpatient As System.Windows.Forms.ListBox

@@ -602,7 +602,7 @@ exitloop:
         testdatetr.Text = testdate.Text
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub btncancel_Click(sender As Object, e As EventArgs) Handles btncancel.Click
         paneltransfer.Visible = False
     End Sub
 

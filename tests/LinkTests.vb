@@ -20,7 +20,7 @@ Public Class LinkTests
                                       f.txtlabtitle.Text = "City Path Lab"
                                       f.btnsave.PerformClick()
                                   End Sub)
-                Click(m.Label18)
+                Click(m.lbllab)
                 Assert.Equal("City Path Lab", New Utilities().GetLabName)
             End Sub)
     End Sub
@@ -40,7 +40,7 @@ Public Class LinkTests
                                          f.btnclose.PerformClick()
                                      End Sub)
                 Answer("OK", "Yes")
-                Click(m.Label17)
+                Click(m.lbldoctors)
                 Assert.Equal("Dr. Mehta,Dr. Shah", listed)
                 Assert.Equal({"Please insert Doctor's Name", "Do you really want to remove this doctor"}, Messages)
                 Dim list As New ListBox
@@ -66,7 +66,7 @@ Public Class LinkTests
                                             f.btnremove.PerformClick()
                                             f.btnclose.PerformClick()
                                         End Sub)
-                Click(m.Label20)
+                Click(m.lblshortcuts)
                 WhenShown(Of HIV)(Sub(f)
                                       f.txtresult.Text = "neg"
                                       f.btnsave.PerformClick()
@@ -96,7 +96,7 @@ Public Class LinkTests
                                            f.txtchemistry.Text = "Erba Chem 5"
                                            f.btnsave.PerformClick()
                                        End Sub)
-                Click(m.Label1)
+                Click(m.lblanalyser)
                 Assert.Equal("Sysmex XP-100", New Utilities().GetAnalyser("Hae"))
                 Assert.Equal("Erba Chem 5", New Utilities().GetAnalyser("Chem"))
             End Sub)
@@ -110,11 +110,11 @@ Public Class LinkTests
                 Dim backup As String = IO.Path.GetFullPath("saved.mdb")
                 Answer("Yes", "OK")
                 PickFile(backup)
-                Click(m.Label2)
+                Click(m.lblbackup)
                 MainTests.AddPatient(m, "Ravi Kumar")
                 Answer("No", "OK")
                 PickFile(backup)
-                Click(m.Label2)
+                Click(m.lblbackup)
                 Assert.Equal({"Asha Rao"}, m.listpatient.Items.Cast(Of String))
                 Assert.Equal("Database restored", Messages.Last())
             End Sub)

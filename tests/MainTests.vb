@@ -21,7 +21,7 @@ Public Class MainTests
                                  d.btnadd.PerformClick()
                                  d.btnclose.PerformClick()
                              End Sub)
-        Click(m.Label17)
+        Click(m.lbldoctors)
     End Sub
 
     ''' <summary>Opens a new report as the user does: the patient, the test's label, then Enter on the doctor.</summary>

@@ -101,7 +101,7 @@ Public Class ScreenTests
                                            f.txtchemistry.Text = "Erba Chem 5"
                                            f.btnsave.PerformClick()
                                        End Sub)
-                Click(m.Label1)
+                Click(m.lblanalyser)
                 Dim seen() As String = TransferFlow(Of Biochemical)(m, m.test21, Sub(f) f.txtglufast.Text = "92", Sub(f) f.txtgt.Text = "31", Function(f) f.txtglufast.Text & "," & f.txtgt.Text)
                 Assert.Equal({"92,", "92,31", "Ravi Kumar/Dr. Shah/" & Date.Today.AddDays(-1).ToString("dd-MMM-yyyy") & "/92,31"}, seen.Take(3))
                 Assert.Contains("txtanalyser: Erba Chem 5", seen(3))
@@ -111,7 +111,7 @@ Public Class ScreenTests
                 ' A new report whose transfer panel was opened and cancelled is still saved.
                 WhenShown(Of Biochemical)(Sub(f)
                                               f.btntransfer.PerformClick()
-                                              f.Button2.PerformClick()
+                                              f.btncancel.PerformClick()
                                               f.btnsave.PerformClick()
                                           End Sub)
                 MainTests.OpenNew(m, "Asha Rao", m.test21)
@@ -138,7 +138,7 @@ Public Class ScreenTests
                                          Next
                                          f.btnclose.PerformClick()
                                      End Sub)
-        Click(m.Label4)
+        Click(m.lbltestparameters)
     End Sub
 
     <Fact>
@@ -152,7 +152,7 @@ Public Class ScreenTests
                                             f.btnadd.PerformClick()
                                             f.btnclose.PerformClick()
                                         End Sub)
-                Click(m.Label20)
+                Click(m.lblshortcuts)
                 Dim grid As String = Nothing
                 WhenShown(Of OtherTest)(Sub(f)
                                             f.btnsave.PerformClick()
@@ -304,7 +304,7 @@ Public Class ScreenTests
                                                  note &= "/" & f.testDetails.Rows.Cast(Of DataGridViewRow).Count(Function(r) r.Cells(1).Value IsNot Nothing) & "/" & f.testDetails(1, 0).Value & " " & f.testDetails(2, 0).Value
                                                  f.btnclose.PerformClick()
                                              End Sub)
-                Click(m.Label4)
+                Click(m.lbltestparameters)
                 Assert.Equal("Tube method/1/S. Typhi O < 1:40", note)
                 Assert.Equal(6, Messages.Count)
                 Assert.Equal({"Please enter Test Name & Rate", "Test Name already exists!!", "Test Name already exists!!"}, Messages.Take(3))
@@ -325,7 +325,7 @@ Public Class ScreenTests
                                                  Raise(f.lknewtest, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(f.lknewtest.Links(0)))
                                                  f.btnclose.PerformClick()
                                              End Sub)
-                Click(m.Label4)
+                Click(m.lbltestparameters)
                 Assert.False(u.IsDefinedTest("Widal Slide"))
             End Sub)
     End Sub
@@ -344,7 +344,7 @@ Public Class ScreenTests
                                             Raise(f.testDetails, "OnCellEndEdit", New DataGridViewCellEventArgs(2, row.Index))
                                             f.btnclose.PerformClick()
                                         End Sub)
-                Click(m.Label5)
+                Click(m.lbltestrates)
                 Assert.Equal(31, listed)
                 Dim rate As String = Nothing
                 WhenShown(Of Dengue)(Sub(f)
@@ -367,12 +367,12 @@ Public Class ScreenTests
                                                  f.rbblank.Checked = True
                                                  f.btnsave.PerformClick()
                                              End Sub)
-                Click(m.Label23)
+                Click(m.lblprintconfigure)
                 WhenShown(Of PrintConfigure)(Sub(f)
                                                  shown &= "/" & f.rbblank.Checked.ToString
                                                  f.Close()
                                              End Sub)
-                Click(m.Label23)
+                Click(m.lblprintconfigure)
                 Assert.Equal("True/True", shown)
                 Assert.Equal("Blank", New Utilities().GetPrintPref)
                 WhenShown(Of Maleria)(Sub(f)
@@ -408,7 +408,7 @@ Public Class ScreenTests
                                           f.btngetit.PerformClick()
                                           f.btnclose.PerformClick()
                                       End Sub)
-                Click(m.Label19)
+                Click(m.lblreports)
                 Assert.Equal({"Please Select Report Type", "Please Select Doctor"}, Messages)
                 Dim today As String = Date.Today.ToString("dd-MMM-yyyy")
                 Assert.Contains("Report: DocPatient_Count.rpt", shown(0))
