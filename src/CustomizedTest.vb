@@ -19,23 +19,23 @@ Public Class CustomizedTest
     End Sub
 
     Private Sub CustomizedTest_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim G As New Utilities
+        Dim ut As New Utilities
         ' Load reads lblaction, so OpenForEdit must run before the form is first shown or the form
         ' takes the new-test branch.
         If lblaction.Text = "Edit" Then
             ' An existing report takes the rate stored for this test and patient; a new one takes
             ' the default rate for the test type.
-            txtrate.Text = G.GetTestRate("Customized Test", lbltestid.Text, lblname.Text)
+            txtrate.Text = ut.GetTestRate("Customized Test", lbltestid.Text, lblname.Text)
         Else
-            lbltestid.Text = G.GetNextTestId(G.GetTableName("Customized Test")).ToString
-            txtrate.Text = G.GetTestRate("Customized Test")
+            lbltestid.Text = ut.GetNextTestId(ut.GetTableName("Customized Test")).ToString
+            txtrate.Text = ut.GetTestRate("Customized Test")
         End If
     End Sub
 
     Private Sub btnsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsave.Click
-        Dim G As New Utilities
+        Dim ut As New Utilities
         ' Shortcuts are resolved before saving so the stored, split text is the expanded text.
-        G.ResolveShortcuts(Me.txtresult)
+        ut.ResolveShortcuts(Me.txtresult)
         Dim success As Boolean
         ' Only "New" and "Edit" do anything; any other action leaves the form open without saving.
         If lblaction.Text = "New" Then
@@ -58,11 +58,11 @@ Public Class CustomizedTest
     Public Function SaveReport() As Boolean
         Dim success As Boolean = True
 
-        Dim G As New Utilities
+        Dim ut As New Utilities
         ' The column order here matches the ordinals that GetReportDetails reads from Select *.
         Dim strQry As String = "Insert into [CustomizedTest](TestId,TestName,TestDate,TestTitle,Result1,Result2,PatientName,DocName) "
         strQry += "values (@testid,@testname,@testdate,@title,@result1,@result2,@pname,@docname)"
-        con = New OleDbConnection(G.DBStr)
+        con = New OleDbConnection(ut.DBStr)
         cmd = New OleDbCommand(strQry, con)
         cmd.Parameters.Add("@testid", OleDbType.BigInt).Value = CLng(lbltestid.Text)
         cmd.Parameters.Add("@testname", OleDbType.VarChar).Value = "Customized Test"
@@ -98,11 +98,11 @@ Public Class CustomizedTest
     Public Function UpdateReport() As Boolean
         Dim success As Boolean = True
 
-        Dim G As New Utilities
+        Dim ut As New Utilities
         ' OLE DB binds parameters by position, not by name, so they are added in the order the
         ' placeholders appear, with testid and testname last.
         Dim strQry As String = "Update [CustomizedTest] SET TestDate=@testdate,TestTitle=@title,Result1=@result1,Result2=@result2,PatientName=@pname,DocName=@docname where TestId=@testid and TestName=@testname"
-        con = New OleDbConnection(G.DBStr)
+        con = New OleDbConnection(ut.DBStr)
         cmd = New OleDbCommand(strQry, con)
         cmd.Parameters.Add("@testdate", OleDbType.Date).Value = testdate.Text
         cmd.Parameters.Add("@title", OleDbType.VarChar).Value = txttitle.Text
@@ -132,9 +132,9 @@ Public Class CustomizedTest
     End Function
 
     Public Sub SaveTestHistory()
-        Dim G As New Utilities
+        Dim ut As New Utilities
         Dim strQry As String = "Insert into [TestHistory](TestName,TestId,TestDate,PatientName,DocName,LabNo) values (@testname,@testid,@testdate,@pname,@dname,@labno)"
-        con = New OleDbConnection(G.DBStr)
+        con = New OleDbConnection(ut.DBStr)
         cmd = New OleDbCommand(strQry, con)
         cmd.Parameters.Add("@testname", OleDbType.VarChar).Value = "Customized Test"
         cmd.Parameters.Add("@testid", OleDbType.BigInt).Value = CLng(lbltestid.Text)
@@ -151,15 +151,15 @@ Public Class CustomizedTest
             con.Close()
         End Try
         ' Billing history is written even when the TestHistory insert failed.
-        G.SaveTestBillHistory("Customized Test", lbltestid.Text, testdate.Text, lblname.Text, lbldoc.Text, txtrate.Text)
+        ut.SaveTestBillHistory("Customized Test", lbltestid.Text, testdate.Text, lblname.Text, lbldoc.Text, txtrate.Text)
     End Sub
 
     Public Sub UpdateTestHistory()
-        Dim G As New Utilities
+        Dim ut As New Utilities
         ' This matches on the current patient name. A transfer rewrites the name in all three
         ' tables so later edits still match.
         Dim strQry As String = "Update [TestHistory] SET TestDate=@testdate, LabNo=@labno where PatientName=@pname and TestId=@testid and TestName=@testname"
-        con = New OleDbConnection(G.DBStr)
+        con = New OleDbConnection(ut.DBStr)
         cmd = New OleDbCommand(strQry, con)
         cmd.Parameters.Add("@testdate", OleDbType.Date).Value = testdate.Text
         cmd.Parameters.Add("@labno", OleDbType.Numeric).Value = txtlabno.Text
@@ -174,23 +174,23 @@ Public Class CustomizedTest
             MsgBox(ex.ToString)
             con.Close()
         End Try
-        G.UpdateTestBillHistory("Customized Test", lbltestid.Text, testdate.Text, lblname.Text, lbldoc.Text, txtrate.Text)
+        ut.UpdateTestBillHistory("Customized Test", lbltestid.Text, testdate.Text, lblname.Text, lbldoc.Text, txtrate.Text)
     End Sub
 
     Public Sub OpenForEdit(ByVal testid As String, ByVal patientname As String)
-        Dim G As New Utilities
+        Dim ut As New Utilities
         lbltestid.Text = testid
         lblname.Text = patientname
-        lblgender.Text = G.GetPatientGender(patientname)
+        lblgender.Text = ut.GetPatientGender(patientname)
         GetReportDetails(testid)
         ' The action is set last, after the fields are filled from the database.
         lblaction.Text = "Edit"
     End Sub
 
     Public Sub GetReportDetails(ByVal testid As String)
-        Dim G As New Utilities
+        Dim ut As New Utilities
         Dim strQry As String = "Select * from [CustomizedTest] Where TestId=@id"
-        con = New OleDbConnection(G.DBStr)
+        con = New OleDbConnection(ut.DBStr)
         cmd = New OleDbCommand(strQry, con)
         cmd.Parameters.Add("@id", OleDbType.VarChar).Value = testid
         Try
@@ -219,8 +219,8 @@ Public Class CustomizedTest
     End Sub
 
     Private Sub btnsaveprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsaveprint.Click
-        Dim G As New Utilities
-        G.ResolveShortcuts(Me.txtresult)
+        Dim ut As New Utilities
+        ut.ResolveShortcuts(Me.txtresult)
         Dim success As Boolean
         If lblaction.Text = "New" Then
             success = SaveReport()
@@ -241,10 +241,10 @@ Public Class CustomizedTest
     End Sub
 
     Private Sub btntransfer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btntransfer.Click
-        Dim G As New Utilities
+        Dim ut As New Utilities
         paneltransfer.Visible = True
-        G.GetPatients(Me.listpatient)
-        G.GetDoctors(Me.listdoctors)
+        ut.GetPatients(Me.listpatient)
+        ut.GetDoctors(Me.listdoctors)
         ' Current patient and doctor are preselected so Done without changes keeps them.
         Me.listpatient.SelectedItem = lblname.Text
         Me.listdoctors.SelectedItem = lbldoc.Text
@@ -273,11 +273,11 @@ Public Class CustomizedTest
     End Sub
 
     Public Sub UpdateTransfer()
-        Dim G As New Utilities
+        Dim ut As New Utilities
         ' The report row matches on TestId alone; the history and bill rows below also match on
         ' TestName.
         Dim strQry As String = "Update [CustomizedTest] SET TestDate=@testdate, PatientName=@pname, DocName=@dname where TestId=@testid"
-        con = New OleDbConnection(G.DBStr)
+        con = New OleDbConnection(ut.DBStr)
         cmd = New OleDbCommand(strQry, con)
         cmd.Parameters.Add("@testdate", OleDbType.Date).Value = testdatetr.Text
         cmd.Parameters.Add("@pname", OleDbType.VarChar).Value = listpatient.SelectedItem
@@ -296,7 +296,7 @@ Public Class CustomizedTest
         End Try
 
         strQry = "Update [TestHistory] SET TestDate=@testdate, PatientName=@pname, DocName=@dname where TestId=@testid and TestName=@testname"
-        con = New OleDbConnection(G.DBStr)
+        con = New OleDbConnection(ut.DBStr)
         cmd = New OleDbCommand(strQry, con)
         cmd.Parameters.Add("@testdate", OleDbType.Date).Value = testdatetr.Text
         cmd.Parameters.Add("@pname", OleDbType.VarChar).Value = listpatient.SelectedItem
@@ -314,7 +314,7 @@ Public Class CustomizedTest
         End Try
 
         strQry = "Update [TestBillHistory] SET TestDate=@testdate, PatientName=@pname, DocName=@dname where TestId=@testid and TestName=@testname"
-        con = New OleDbConnection(G.DBStr)
+        con = New OleDbConnection(ut.DBStr)
         cmd = New OleDbCommand(strQry, con)
         cmd.Parameters.Add("@testdate", OleDbType.Date).Value = testdatetr.Text
         cmd.Parameters.Add("@pname", OleDbType.VarChar).Value = listpatient.SelectedItem
@@ -340,9 +340,9 @@ Public Class CustomizedTest
         Dim title As String = String.Empty
         Dim tdate As Date
         Dim reader As OleDbDataReader
-        Dim G As New Utilities
+        Dim ut As New Utilities
         Dim ds1 As New DataSet1
-        con = New OleDbConnection(G.DBStr)
+        con = New OleDbConnection(ut.DBStr)
         Try
             ' The Lab table is loaded as the report's data source before the report is verified
             ' and refreshed.
@@ -380,7 +380,7 @@ Public Class CustomizedTest
         End Try
         ' The receipt prompt comes before the report itself is printed.
         If (MessageBox.Show("Do you want print receipt?", "Patho Lab", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes) Then
-            G.PrintReceipt(patient, CStr(testid), "Customized Test", title)
+            ut.PrintReceipt(patient, CStr(testid), "Customized Test", title)
         End If
         Dim t As TextObject
         ' The report must contain a text object named "txttitle" and parameters with exactly these
@@ -389,8 +389,8 @@ Public Class CustomizedTest
         t.Text = title
         r.SetParameterValue("PName", pname)
         r.SetParameterValue("TestDate", tdate.Date.ToShortDateString)
-        r.SetParameterValue("Gender", G.GetPatientGender(pname))
-        r.SetParameterValue("LabNo", G.GetLabNo(CStr(testid), "Customized Test", tdate))
+        r.SetParameterValue("Gender", ut.GetPatientGender(pname))
+        r.SetParameterValue("LabNo", ut.GetLabNo(CStr(testid), "Customized Test", tdate))
         r.SetParameterValue("DocName", doc)
         r.SetParameterValue("Result", result)
         ' One uncollated copy; start and end page 0 print all pages.

@@ -292,9 +292,7 @@ Public Class Maleria
         cmd.Parameters.Add("@pname", OleDbType.VarChar).Value = listpatient.SelectedItem
         cmd.Parameters.Add("@dname", OleDbType.VarChar).Value = listdoctors.SelectedItem
         cmd.Parameters.Add("@testid", OleDbType.BigInt).Value = CLng(Me.lbltestidtr.Text)
-        ' OleDb binds parameters by position, not by name, so this fifth value fills
-        ' TestName=@testname even though it is added as "@dname".
-        cmd.Parameters.Add("@dname", OleDbType.VarChar).Value = "Maleria Antigen"
+        cmd.Parameters.Add("@testname", OleDbType.VarChar).Value = "Maleria Antigen"
 
         Try
             con.Open()

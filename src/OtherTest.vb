@@ -334,13 +334,13 @@ exitloop:
 
     Public Sub UpdateTestHistory()
 
-        Dim InsertReport As String
+        Dim updatequery As String
         Dim u As New Utilities
         ' The row is found by the current patient name, so it must match the name stored in
         ' TestHistory.
-        InsertReport = "Update [TestHistory] SET TestDate=@testdate, LabNo=@labno where PatientName=@pname and TestId=@testid and TestName=@testname"
+        updatequery = "Update [TestHistory] SET TestDate=@testdate, LabNo=@labno where PatientName=@pname and TestId=@testid and TestName=@testname"
         con = New OleDbConnection(u.DBStr)
-        cmd = New OleDbCommand(InsertReport, con)
+        cmd = New OleDbCommand(updatequery, con)
         cmd.Parameters.Add("@testdate", OleDbType.Date).Value = testdate.Text
         cmd.Parameters.Add("@labno", OleDbType.Numeric).Value = txtlabno.Text
         cmd.Parameters.Add("@pname", OleDbType.VarChar).Value = lblname.Text
@@ -464,7 +464,7 @@ exitloop:
         Dim docname As String
         Dim orpt As New OtherReport
 
-        Dim maleriardr As OleDbDataReader
+        Dim reader As OleDbDataReader
 
         Dim ds As DataSet1
         Dim param_dr, result_dr, range_dr As String
@@ -511,21 +511,21 @@ exitloop:
         cmd.Parameters.Add("@testname", OleDbType.VarChar).Value = testname
         Try
             con.Open()
-            maleriardr = cmd.ExecuteReader
-            Do While maleriardr.Read
+            reader = cmd.ExecuteReader
+            Do While reader.Read
                 ' Each column is built as one multi-line string, with a dashed line after every
                 ' entry, so that the parameter, result and range texts line up row by row. The
                 ' result column uses the shorter dash line.
-                param_dr = param_dr + maleriardr(0).ToString + newline + Shortline + newline
-                result_dr = result_dr + maleriardr(1).ToString + newline + shortline_union + newline
-                range_dr = range_dr + maleriardr(2).ToString + newline + Shortline + newline
+                param_dr = param_dr + reader(0).ToString + newline + Shortline + newline
+                result_dr = result_dr + reader(1).ToString + newline + shortline_union + newline
+                range_dr = range_dr + reader(2).ToString + newline + Shortline + newline
                 ' With no rows, testdate keeps the default Date value, and that value is what gets
                 ' printed and passed to GetLabNo.
-                testdate = CDate(maleriardr(3).ToString)
-                patientname = maleriardr(4).ToString
-                docname = maleriardr(5).ToString
+                testdate = CDate(reader(3).ToString)
+                patientname = reader(4).ToString
+                docname = reader(5).ToString
             Loop
-            maleriardr.Close()
+            reader.Close()
             con.Close()
         Catch ex As Exception
             con.Close()
@@ -624,20 +624,18 @@ exitloop:
     End Sub
 
     Public Sub UpdateTransfer()
-        Dim updateuser As String
+        Dim query As String
         Dim u As New Utilities
         ' The same test id and test name are used to find the rows in all three tables. Each
         ' update runs on its own, so a failure in one does not stop the others.
-        updateuser = "Update [DefineTestParameterValue] SET TestDate=@testdate, PatientName=@pname, DocName=@dname where TestId=@testid and TestName=@testname"
+        query = "Update [DefineTestParameterValue] SET TestDate=@testdate, PatientName=@pname, DocName=@dname where TestId=@testid and TestName=@testname"
         con = New OleDbConnection(u.DBStr)
-        cmd = New OleDbCommand(updateuser, con)
-        ' OLE DB fills these parameters by position, not by name, so the fifth value added binds
-        ' to TestName whatever label it carries.
+        cmd = New OleDbCommand(query, con)
         cmd.Parameters.Add("@testdate", OleDbType.Date).Value = testdatetr.Text
         cmd.Parameters.Add("@pname", OleDbType.VarChar).Value = listpatient.SelectedItem
         cmd.Parameters.Add("@dname", OleDbType.VarChar).Value = listdoctors.SelectedItem
         cmd.Parameters.Add("@testid", OleDbType.BigInt).Value = CLng(lbltestidtr.Text)
-        cmd.Parameters.Add("@dname", OleDbType.VarChar).Value = cbtest.SelectedItem
+        cmd.Parameters.Add("@testname", OleDbType.VarChar).Value = cbtest.SelectedItem
         Try
             con.Open()
             cmd.ExecuteNonQuery()
@@ -652,9 +650,9 @@ exitloop:
 
         'update history
 
-        updateuser = "Update [TestHistory] SET TestDate=@testdate, PatientName=@pname, DocName=@dname where TestId=@testid and TestName=@testname"
+        query = "Update [TestHistory] SET TestDate=@testdate, PatientName=@pname, DocName=@dname where TestId=@testid and TestName=@testname"
         con = New OleDbConnection(u.DBStr)
-        cmd = New OleDbCommand(updateuser, con)
+        cmd = New OleDbCommand(query, con)
         cmd.Parameters.Add("@testdate", OleDbType.Date).Value = testdatetr.Text
         cmd.Parameters.Add("@pname", OleDbType.VarChar).Value = listpatient.SelectedItem
         cmd.Parameters.Add("@dname", OleDbType.VarChar).Value = listdoctors.SelectedItem
@@ -674,9 +672,9 @@ exitloop:
 
         'update bill history
 
-        updateuser = "Update [TestBillHistory] SET TestDate=@testdate, PatientName=@pname, DocName=@dname where TestId=@testid and TestName=@testname"
+        query = "Update [TestBillHistory] SET TestDate=@testdate, PatientName=@pname, DocName=@dname where TestId=@testid and TestName=@testname"
         con = New OleDbConnection(u.DBStr)
-        cmd = New OleDbCommand(updateuser, con)
+        cmd = New OleDbCommand(query, con)
         cmd.Parameters.Add("@testdate", OleDbType.Date).Value = testdatetr.Text
         cmd.Parameters.Add("@pname", OleDbType.VarChar).Value = listpatient.SelectedItem
         cmd.Parameters.Add("@dname", OleDbType.VarChar).Value = listdoctors.SelectedItem

@@ -289,8 +289,7 @@ Public Class SickleCells
         cmd.Parameters.Add("@pname", OleDbType.VarChar).Value = listpatient.SelectedItem
         cmd.Parameters.Add("@dname", OleDbType.VarChar).Value = listdoctors.SelectedItem
         cmd.Parameters.Add("@testid", OleDbType.BigInt).Value = CLng(lbltestidtr.Text)
-        ' Binding is positional, so this fifth value fills the TestName slot whatever its name.
-        cmd.Parameters.Add("@dname", OleDbType.VarChar).Value = "Sickle Cells Test"
+        cmd.Parameters.Add("@testname", OleDbType.VarChar).Value = "Sickle Cells Test"
 
         Try
             con.Open()

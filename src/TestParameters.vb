@@ -184,7 +184,7 @@ Public Class TestParameters
         util = New Utilities
         connection = New OleDbConnection(util.DBStr)
         command = New OleDbCommand("Delete from [DefineTest] where SrNo=@srno", connection)
-        command.Parameters.Add("@name", OleDbType.BigInt).Value = CLng(srno)
+        command.Parameters.Add("@srno", OleDbType.BigInt).Value = CLng(srno)
         Try
             connection.Open()
             command.ExecuteNonQuery()

@@ -535,21 +535,21 @@ Public Class Utilities
         con = New OleDbConnection(DBStr)
         cmd = New OleDbCommand("Select Max(LabNo) from [Patient]", con)
         Dim sLabNo As String
-        Dim testId As Long
+        Dim labNo As Long
         Try
             con.Open()
             sLabNo = cmd.ExecuteScalar.ToString
             If sLabNo = vbNullString Then
-                testId = 1
+                labNo = 1
             Else
-                testId = CLng(sLabNo) + 1
+                labNo = CLng(sLabNo) + 1
             End If
             con.Close()
         Catch ex As Exception
             con.Close()
             MsgBox(ex.ToString)
         End Try
-        Return testId
+        Return labNo
     End Function
     Sub PrintReceipt(ByVal strPatient As String, ByVal testid As String, ByVal testName As String, Optional ByVal title As String = Nothing)
         Dim t As Utilities = New Utilities
