@@ -48,16 +48,14 @@ Public Class Biochemical
 
 
         If lblaction.Text = "New" Then
-            Dim flag As Boolean = SaveReport()
             ' The history and bill rows are written only after the report insert succeeds. On
             ' failure the form stays open with the entered values kept.
-            If flag Then
+            If SaveReport() Then
                 SaveTestHistory()
                 Me.Close()
             End If
         ElseIf lblaction.Text = "Edit" Then
-            Dim flag As Boolean = UpdateReport()
-            If flag Then
+            If UpdateReport() Then
                 UpdateTestHistory()
                 Me.Close()
             End If
@@ -79,15 +77,13 @@ Public Class Biochemical
         Next
 
         If lblaction.Text = "New" Then
-            Dim flag As Boolean = SaveReport()
-            If flag Then
+            If SaveReport() Then
                 SaveTestHistory()
                 PrintReport(lbltestid.Text, lblname.Text)
                 Me.Close()
             End If
         ElseIf lblaction.Text = "Edit" Then
-            Dim flag As Boolean = UpdateReport()
-            If flag Then
+            If UpdateReport() Then
                 UpdateTestHistory()
                 PrintReport(lbltestid.Text, lblname.Text)
                 Me.Close()
@@ -441,8 +437,7 @@ Public Class Biochemical
         Dim ut As New Utilities
         ' The receipt prompt comes first and is independent of the report. Answering No still
         ' prints the report.
-        Dim flag As Boolean = MessageBox.Show("Do you want print receipt?", "Patho Lab", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes
-        If flag Then
+        If MessageBox.Show("Do you want print receipt?", "Patho Lab", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             ut.PrintReceipt(patient, testid, "Biochemical Test", Nothing)
         End If
 

@@ -141,7 +141,7 @@ Partial Public Class Main
             ' This matches the provider's full error text for a unique-index violation, which here
             ' means a duplicate PatientName. Any other wording, including a translated message,
             ' falls through to the generic box.
-            If ex.Message.ToString = "The changes you requested to the table were not successful because they would create duplicate values in the index, primary key, or relationship.  Change the data in the field or fields that contain duplicate data, remove the index, or redefine the index to permit duplicate entries and try again." Then
+            If ex.Message = "The changes you requested to the table were not successful because they would create duplicate values in the index, primary key, or relationship.  Change the data in the field or fields that contain duplicate data, remove the index, or redefine the index to permit duplicate entries and try again." Then
                 MsgBox("Patient Name already exists", MsgBoxStyle.Information)
                 txtname.Focus()
             Else
@@ -181,7 +181,7 @@ Partial Public Class Main
         Catch ex As Exception
             ' Same exact-text match as in SavePatient. A rename onto an existing name ends up
             ' here, and the panel stays enabled so the name can be corrected.
-            If ex.Message.ToString = "The changes you requested to the table were not successful because they would create duplicate values in the index, primary key, or relationship.  Change the data in the field or fields that contain duplicate data, remove the index, or redefine the index to permit duplicate entries and try again." Then
+            If ex.Message = "The changes you requested to the table were not successful because they would create duplicate values in the index, primary key, or relationship.  Change the data in the field or fields that contain duplicate data, remove the index, or redefine the index to permit duplicate entries and try again." Then
                 MsgBox("Patient Name already exists", MsgBoxStyle.Information)
                 txtname.Focus()
             Else
@@ -267,13 +267,6 @@ Partial Public Class Main
         ' The Shared field test must be set before OpenTest_Edit, which chooses the form from it
         ' rather than from a parameter.
         test = u.GetTestNo(testname)
-        Dim gender As String
-        gender = String.Empty
-        If rbmale.Checked Then
-            gender = "Male"
-        ElseIf rbfemale.Checked Then
-            gender = "Female"
-        End If
         ' testdate is passed as a String into a DateTime parameter, so the date text is converted
         ' using the current culture's date format.
         OpenTest_Edit(testid, listpatient.SelectedItem, testdate, testname)

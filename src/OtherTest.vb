@@ -259,12 +259,11 @@ Public Class OtherTest
                 reportsaved = False
                 MsgBox(ex.ToString)
                 con.Close()
-                GoTo exitloop
+                Exit For
             End Try
 
         Next
 
-exitloop:
         Return reportsaved
     End Function
 
@@ -295,10 +294,9 @@ exitloop:
                 reportsaved = False
                 MsgBox(ex.ToString)
                 con.Close()
-                GoTo exitloop
+                Exit For
             End Try
         Next
-exitloop:
         Return reportsaved
     End Function
 

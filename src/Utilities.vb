@@ -9,9 +9,7 @@ Public Class Utilities
 #End Region
 #Region "Functions"
     Function DBStr() As String
-        Dim constr As String =
-  "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=PathoLab.mdb;Jet OLEDB:Database Password=" & My.Settings.DBPassword
-        Return constr
+        Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=PathoLab.mdb;Jet OLEDB:Database Password=" & My.Settings.DBPassword
     End Function
     Function GetNextTestId(ByVal table As String) As Long
         con = New OleDbConnection(DBStr)
@@ -111,9 +109,8 @@ Public Class Utilities
         End Try
     End Sub
     Sub SaveTestBillHistory(ByVal testName As String, ByVal testId As String, ByVal testDate As String, ByVal patient As String, ByVal docName As String, ByVal rate As String)
-        Dim t As Utilities = New Utilities
         Dim query As String = "Insert into [TestBillHistory](TestName,TestId,TestDate,PatientName,DocName,TestRate) values (@testname,@testid,@testdate,@pname,@dname,@rate)"
-        con = New OleDbConnection(t.DBStr)
+        con = New OleDbConnection(DBStr)
         cmd = New OleDbCommand(query, con)
         cmd.Parameters.Add("@testname", OleDbType.VarChar).Value = testName
         cmd.Parameters.Add("@testid", OleDbType.BigInt).Value = CLng(testId)
@@ -131,9 +128,8 @@ Public Class Utilities
         End Try
     End Sub
     Sub UpdateTestBillHistory(ByVal testName As String, ByVal testId As String, ByVal testDate As String, ByVal patient As String, ByVal docName As String, ByVal rate As String)
-        Dim t As Utilities = New Utilities
         Dim query As String = "Update [TestBillHistory] SET TestDate=@testdate,TestRate=@rate,DocName=@docname where PatientName=@pname and TestId=@testid and TestName=@testname"
-        con = New OleDbConnection(t.DBStr)
+        con = New OleDbConnection(DBStr)
         cmd = New OleDbCommand(query, con)
         cmd.Parameters.Add("@testdate", OleDbType.Date).Value = testDate
         cmd.Parameters.Add("@rate", OleDbType.Double).Value = rate
@@ -321,7 +317,7 @@ Public Class Utilities
     Sub RemoveTest(ByVal tablename As String, ByVal testid As Long)
         con = New OleDbConnection(DBStr)
         cmd = New OleDbCommand("Delete from [" & Replace(tablename, "]", "") & "] Where TestId=@testid", con)
-        cmd.Parameters.Add("@testid", OleDbType.BigInt).Value = CLng(testid)
+        cmd.Parameters.Add("@testid", OleDbType.BigInt).Value = testid
         Try
             con.Open()
             cmd.ExecuteNonQuery()
@@ -366,7 +362,7 @@ Public Class Utilities
     Sub RemoveTestHistory(ByVal testname As String, ByVal testid As Long)
         con = New OleDbConnection(DBStr)
         cmd = New OleDbCommand("Delete from [TestHistory] Where TestId=@testid and TestName=@testname", con)
-        cmd.Parameters.Add("@testid", OleDbType.BigInt).Value = CLng(testid)
+        cmd.Parameters.Add("@testid", OleDbType.BigInt).Value = testid
         cmd.Parameters.Add("@testname", OleDbType.VarChar).Value = testname
         Try
             con.Open()
@@ -379,7 +375,7 @@ Public Class Utilities
 
         con = New OleDbConnection(DBStr)
         cmd = New OleDbCommand("Delete from [TestBillHistory] Where TestId=@testid and TestName=@testname", con)
-        cmd.Parameters.Add("@testid", OleDbType.BigInt).Value = CLng(testid)
+        cmd.Parameters.Add("@testid", OleDbType.BigInt).Value = testid
         cmd.Parameters.Add("@testname", OleDbType.VarChar).Value = testname
         Try
             con.Open()
@@ -391,9 +387,8 @@ Public Class Utilities
         End Try
     End Sub
     Function GetPatientGender(ByVal patientname As String) As String
-        Dim t As New Utilities
         Dim strGender As String = String.Empty
-        con = New OleDbConnection(t.DBStr)
+        con = New OleDbConnection(DBStr)
         cmd = New OleDbCommand("Select Gender from [Patient] Where PatientName=@name", con)
         cmd.Parameters.Add("@name", OleDbType.VarChar).Value = patientname
         Try
@@ -454,7 +449,6 @@ Public Class Utilities
     Function GetBloodGroup(ByVal name As String) As String
         Dim strGroup As String = String.Empty
         con = New OleDbConnection(DBStr)
-        Dim query As String = String.Empty
         cmd = New OleDbCommand("Select BloodGroup from [Patient] where PatientName=@name", con)
         cmd.Parameters.Add("@name", OleDbType.VarChar).Value = name
         Try
@@ -557,7 +551,7 @@ Public Class Utilities
         If GetPrintPref() = "Blank" Then
             GetReportHead_Bill()
         End If
-        con = New OleDbConnection(t.DBStr)
+        con = New OleDbConnection(DBStr)
         cmd = New OleDbCommand("Select TestName,TestId,TestDate,DocName,TestRate,PatientName from [TestBillHistory] where TestId=@testid And TestName=@testName", con)
         cmd.Parameters.Add("@testid", OleDbType.BigInt).Value = testid
         cmd.Parameters.Add("@testName", OleDbType.VarChar).Value = testName
@@ -587,9 +581,8 @@ Public Class Utilities
     End Sub
 
     Sub GetPatientDetails(ByVal pName As String)
-        Dim t As Utilities = New Utilities
         Dim dst As New DataSet1
-        Dim connection As OleDbConnection = New OleDbConnection(t.DBStr)
+        Dim connection As OleDbConnection = New OleDbConnection(DBStr)
         Dim cmd As OleDbCommand = New OleDbCommand("Select PatientName,Gender,ContactNo from [Patient] where PatientName=@pname", connection)
         cmd.Parameters.Add("@pname", OleDbType.VarChar).Value = pName
         Try
@@ -607,8 +600,7 @@ Public Class Utilities
     End Sub
     Sub GetReportHead_Bill()
         Dim dst As New DataSet1
-        Dim t As New Utilities
-        Dim connection As OleDbConnection = New OleDbConnection(t.DBStr)
+        Dim connection As OleDbConnection = New OleDbConnection(DBStr)
         Dim cmd As OleDbCommand = New OleDbCommand("select * from [Lab]", connection)
         Try
             Dim da As New OleDbDataAdapter(cmd)
