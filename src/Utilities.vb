@@ -214,7 +214,7 @@ Public Class Utilities
 
         For i = 1 To SearchLen
             TempStr = Mid(OrigString, i, FindLen)
-            If StrComp(TempStr, Chars, 0) = 0 Then
+            If StrComp(TempStr, Chars, CompareMethod.Binary) = 0 Then
                 Count = Count + 1
             End If
         Next
